@@ -1,0 +1,54 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents pptPreviewPictureBox As System.Windows.Forms.GroupBox
+    Friend WithEvents pptSlidesPerSheetComboBox As System.Windows.Forms.PictureBox
+    Private WithEvents documentGroupBox15 As System.Windows.Forms.ComboBox
+    Friend WithEvents pptCustomSlidesPanel As System.Windows.Forms.GroupBox
+    Friend WithEvents closeSlideCSButton As System.Windows.Forms.Panel
+    Friend WithEvents pptSlideRangeToTextBox As System.Windows.Forms.Button
+    Friend WithEvents pptSlideRangeFromTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents label11 As System.Windows.Forms.TextBox
+    Friend WithEvents label7 As System.Windows.Forms.Label
+    Friend WithEvents pptSlideRangeComboBox As System.Windows.Forms.Label
+    Private WithEvents documentGroupBox16 As System.Windows.Forms.ComboBox
+    Friend WithEvents optPptPrintOutline As System.Windows.Forms.GroupBox
+    Friend WithEvents optPptPrintNotesPages As System.Windows.Forms.RadioButton
+    Friend WithEvents optPptPrintFullPage As System.Windows.Forms.RadioButton
+    Friend WithEvents documentGroupBox9 As System.Windows.Forms.RadioButton
+    Friend WithEvents chkPptSlideNo As System.Windows.Forms.GroupBox
+    Friend WithEvents chkPptPrintDate As System.Windows.Forms.CheckBox
+    Friend WithEvents documentGroupBox17 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPptScaleToFit As System.Windows.Forms.CheckBox
+    Friend WithEvents printOptionsTab6 As System.Windows.Forms.GroupBox
+    Friend WithEvents textGroupPanel As System.Windows.Forms.CheckBox
+    Friend WithEvents label10 As System.Windows.Forms.TabPage
+    Friend WithEvents label9 As System.Windows.Forms.GroupBox
+    Friend WithEvents textFontSizeComboBox As System.Windows.Forms.GroupBox
+    Friend WithEvents textFontNameComboBox As System.Windows.Forms.Label
+    Friend WithEvents openTextInWordCheckBox As System.Windows.Forms.Label
+    Private WithEvents documentGroupBox18 As System.Windows.Forms.ComboBox
+    Private WithEvents optHtmlSource As System.Windows.Forms.ComboBox
+    Friend WithEvents optHtmlDesign As System.Windows.Forms.CheckBox
+    Friend WithEvents menuStrip As System.Windows.Forms.GroupBox
+    Friend WithEvents filesMenuItem As System.Windows.Forms.RadioButton
+    Friend WithEvents addFilesMenuItem As System.Windows.Forms.RadioButton
+    Private WithEvents addFolderMenuItem As System.Windows.Forms.MenuStrip
+    Private WithEvents delSelMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents delAllMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents toolStripSeparator1 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents exitMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents toolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents schedulerMenuItem As System.Windows.Forms.ToolStripSeparator
+    Private WithEvents dirWatcherMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents errorLogMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents printLogMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents toolStripSeparator9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents showSerMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents viewShowHidePrintOptionMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents schMenuItem As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents addNewTaskMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator11 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents removeTaskMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator10 As System.Windows.Forms.ToolStripMenuItem
+End Class
