@@ -11,6 +11,15 @@ Public Class FileSearchForm
 
     End Sub
 
+    ''' <summary>
+    ''' The task list that MainForm fills.
+    ''' </summary>
+    Public ReadOnly Property ItemsListView As ListView
+        Get
+            Return lstTasks
+        End Get
+    End Property
+
     Private Sub lstTasks_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles lstTasks.SelectedIndexChanged
         For Each stPoint As ListViewItem In lstTasks.SelectedItems
             'Populate Files list

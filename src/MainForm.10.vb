@@ -15,7 +15,7 @@ Partial Public Class MainForm
     ''' </summary>
     Friend WithEvents scheduleListPanel As System.Windows.Forms.Panel
     Friend WithEvents scheduleEditPanel As System.Windows.Forms.Panel
-    Friend WithEvents applyScheduleButton As System.Windows.Forms.Panel
+    Friend WithEvents applyScheduleButton As System.Windows.Forms.Button
     ''' <summary>
     ''' Private fields can be used only inside MainForm, including its other partial files. Friend
     ''' fields can be used by any code in the same assembly, so changing one to Private can break
@@ -26,9 +26,9 @@ Partial Public Class MainForm
     Friend WithEvents scheduleLayoutTable As System.Windows.Forms.Panel
     Friend WithEvents scheduleSubTable As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents scheduleSubTable2 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents statusColumn As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents statusColumn As System.Windows.Forms.ColumnHeader
     Friend WithEvents scheduleSubTable3 As System.Windows.Forms.ColumnHeader
-    Friend WithEvents taskNameTextBox As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents taskNameTextBox As System.Windows.Forms.TextBox
     Friend WithEvents fileContextMenu As System.Windows.Forms.TextBox
 
     Friend WithEvents addToTaskMenuItem As System.Windows.Forms.ContextMenuStrip
@@ -44,23 +44,23 @@ Partial Public Class MainForm
     Friend WithEvents progressBar As System.Windows.Forms.Panel
     Friend WithEvents progressLabel As System.Windows.Forms.ProgressBar
     Friend WithEvents progressStatusLabel As System.Windows.Forms.Label
-    Friend WithEvents stopButton As System.Windows.Forms.Label
+    Friend WithEvents stopButton As System.Windows.Forms.Button
     Friend WithEvents processStatusLabel As System.Windows.Forms.Button
-    Friend WithEvents fileListView As System.Windows.Forms.Label
-    Friend WithEvents fileNameColumn As System.Windows.Forms.ListView
+    Friend WithEvents fileListView As System.Windows.Forms.ListView
+    Friend WithEvents fileNameColumn As System.Windows.Forms.ColumnHeader
     Friend WithEvents fileStatusColumn As System.Windows.Forms.ColumnHeader
     Friend WithEvents filePathColumn As System.Windows.Forms.ColumnHeader
     Friend WithEvents mainToolStrip As System.Windows.Forms.ColumnHeader
-    Friend WithEvents addFilesButton As System.Windows.Forms.ToolStrip
+    Friend WithEvents addFilesButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents toolStripSeparator7 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents addFolderButton As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents addFolderButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents toolStripSeparator4 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents deleteSelectedButton As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents deleteSelectedButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents toolStripSeparator8 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents emptyListButton As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents emptyListButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents printTable As System.Windows.Forms.ToolStripButton
     Private WithEvents printLayoutTable As System.Windows.Forms.TableLayoutPanel
     Private WithEvents printSubTable As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents advancePrinterSettingsButton As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents advancePrinterSettingsButton As System.Windows.Forms.Button
     Private WithEvents paperOrientationComboBox As System.Windows.Forms.Button
 End Class

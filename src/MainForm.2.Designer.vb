@@ -15,9 +15,9 @@ Partial Class MainForm
     Private WithEvents _pdfFilesCheckBox As System.Windows.Forms.CheckBox
     Private WithEvents _allFilesCheckBox As System.Windows.Forms.CheckBox
     Private WithEvents _wordFilesCheckBox As System.Windows.Forms.CheckBox
-    Private WithEvents _cancelSerButton As System.Windows.Forms.CheckBox
-    Private WithEvents _errorLogPanel As System.Windows.Forms.CheckBox
-    Private WithEvents _scheduleDatePicker As System.Windows.Forms.ComboBox
+    Private WithEvents _cancelSerButton As System.Windows.Forms.Button
+    Private WithEvents _errorLogPanel As System.Windows.Forms.Panel
+    Private WithEvents _scheduleDatePicker As System.Windows.Forms.DateTimePicker
     Private WithEvents _scheduleTimePicker As System.Windows.Forms.DateTimePicker
     Private WithEvents _optionsPanel As System.Windows.Forms.TableLayoutPanel
     Private WithEvents _scheduleMainPanel As System.Windows.Forms.TableLayoutPanel

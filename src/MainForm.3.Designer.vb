@@ -14,12 +14,12 @@ Partial Class MainForm
     Friend WithEvents zoomDocComboBox As System.Windows.Forms.PictureBox
     Private WithEvents documentGroupBox3 As System.Windows.Forms.ComboBox
     Friend WithEvents customPagesPanel As System.Windows.Forms.GroupBox
-    Friend WithEvents closeCustomPagesButton As System.Windows.Forms.Panel
+    Friend WithEvents closeCustomPagesButton As System.Windows.Forms.Button
     Friend WithEvents docPageRangeTextBox As System.Windows.Forms.Button
     Friend WithEvents label1 As System.Windows.Forms.TextBox
     Friend WithEvents printRangeDocComboBox As System.Windows.Forms.Label
     Private WithEvents documentGroupBox2 As System.Windows.Forms.ComboBox
-    Friend WithEvents docPrintHiddenCheckBox As System.Windows.Forms.GroupBox
+    Friend WithEvents docPrintHiddenCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents docPrintDrawingsCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents docPrintReverseCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents docPrintBackgroundCheckBox As System.Windows.Forms.CheckBox
@@ -36,7 +36,7 @@ Partial Class MainForm
     Friend WithEvents xlsLeftMarginTextBox As System.Windows.Forms.TextBox
     Friend WithEvents xlsBottomMarginTextBox As System.Windows.Forms.TextBox
     Friend WithEvents xlsTopMarginTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents closeXlsMarginButton As System.Windows.Forms.TextBox
+    Friend WithEvents closeXlsMarginButton As System.Windows.Forms.Button
     Friend WithEvents label6 As System.Windows.Forms.Button
     Friend WithEvents label5 As System.Windows.Forms.Label
     Friend WithEvents label3 As System.Windows.Forms.Label

@@ -5,7 +5,7 @@ Partial Class MainForm
     Friend WithEvents pptSlidesPerSheetComboBox As System.Windows.Forms.PictureBox
     Private WithEvents documentGroupBox15 As System.Windows.Forms.ComboBox
     Friend WithEvents pptCustomSlidesPanel As System.Windows.Forms.GroupBox
-    Friend WithEvents closeSlideCSButton As System.Windows.Forms.Panel
+    Friend WithEvents closeSlideCSButton As System.Windows.Forms.Button
     Friend WithEvents pptSlideRangeToTextBox As System.Windows.Forms.Button
     Friend WithEvents pptSlideRangeFromTextBox As System.Windows.Forms.TextBox
     Friend WithEvents label11 As System.Windows.Forms.TextBox
@@ -28,25 +28,25 @@ Partial Class MainForm
     Friend WithEvents textFontNameComboBox As System.Windows.Forms.Label
     Friend WithEvents openTextInWordCheckBox As System.Windows.Forms.Label
     Private WithEvents documentGroupBox18 As System.Windows.Forms.ComboBox
-    Private WithEvents optHtmlSource As System.Windows.Forms.ComboBox
+    Private WithEvents optHtmlSource As System.Windows.Forms.RadioButton
     Friend WithEvents optHtmlDesign As System.Windows.Forms.CheckBox
-    Friend WithEvents menuStrip As System.Windows.Forms.GroupBox
-    Friend WithEvents filesMenuItem As System.Windows.Forms.RadioButton
-    Friend WithEvents addFilesMenuItem As System.Windows.Forms.RadioButton
-    Private WithEvents addFolderMenuItem As System.Windows.Forms.MenuStrip
+    Friend WithEvents menuStrip As System.Windows.Forms.MenuStrip
+    Friend WithEvents filesMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents addFilesMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents addFolderMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents delSelMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents delAllMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents toolStripSeparator1 As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents exitMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents toolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Private WithEvents schedulerMenuItem As System.Windows.Forms.ToolStripSeparator
+    Private WithEvents schedulerMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents dirWatcherMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents errorLogMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents printLogMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents toolStripSeparator9 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents showSerMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents viewShowHidePrintOptionMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents schMenuItem As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents schMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents addNewTaskMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents toolStripSeparator11 As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents removeTaskMenuItem As System.Windows.Forms.ToolStripMenuItem

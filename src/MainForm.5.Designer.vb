@@ -1,13 +1,13 @@
 Partial Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents setTaskStatusMenuItem As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents helpUrlMenuItem As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents setTaskStatusMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents helpUrlMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents registerMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents toolStripSeparator3 As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents aboutMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents tableLayoutPanel7 As System.Windows.Forms.ToolStripMenuItem
-    Private WithEvents printButton As System.Windows.Forms.ToolStripSeparator
+    Private WithEvents printButton As System.Windows.Forms.Button
     Private WithEvents tableLayoutPanel9 As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents tableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
     Private WithEvents usePSCheckBox As System.Windows.Forms.Button
@@ -15,7 +15,7 @@ Partial Class MainForm
     Friend WithEvents tableLayoutPanel3 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents groupBox22 As System.Windows.Forms.CheckBox
     Friend WithEvents tempSchTree As System.Windows.Forms.GroupBox
-    Friend WithEvents timeLeftColumn As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents timeLeftColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents label8 As System.Windows.Forms.GroupBox
     Friend WithEvents label18 As System.Windows.Forms.TreeView
     Friend WithEvents label19 As System.Windows.Forms.ColumnHeader
@@ -23,17 +23,17 @@ Partial Class MainForm
     Friend WithEvents label20 As System.Windows.Forms.Label
     Friend WithEvents tableLayoutPanel17 As System.Windows.Forms.Label
     Friend WithEvents label12 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents repeatSchListView As System.Windows.Forms.Label
+    Friend WithEvents repeatSchListView As System.Windows.Forms.ListView
     Friend WithEvents columnHeader5 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents closePrintOptionButton As System.Windows.Forms.Label
+    Friend WithEvents closePrintOptionButton As System.Windows.Forms.Button
     Friend WithEvents removeAllTaskMenuItem As System.Windows.Forms.ListView
     Friend WithEvents activateAllTaskMenuItem As System.Windows.Forms.ColumnHeader
-    Friend WithEvents triggerColumn As System.Windows.Forms.Button
+    Friend WithEvents triggerColumn As System.Windows.Forms.ColumnHeader
     Friend WithEvents selectAllMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tableLayoutPanel18 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents schFolderTextBox As System.Windows.Forms.ColumnHeader
-    Friend WithEvents schFolderCheckBox As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents addSchFolderButton As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents schFolderTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents schFolderCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents addSchFolderButton As System.Windows.Forms.Button
     Friend WithEvents tableLayoutPanel19 As System.Windows.Forms.TextBox
     Friend WithEvents schFilesCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents addSchFilesButton As System.Windows.Forms.Button
@@ -44,11 +44,11 @@ Partial Class MainForm
     Friend WithEvents viewPDFFilesCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents tableLayoutPanel20 As System.Windows.Forms.TabPage
     Friend WithEvents pdfOutputFolderTextBox As System.Windows.Forms.GroupBox
-    Friend WithEvents browsePDFOFButton As System.Windows.Forms.CheckBox
+    Friend WithEvents browsePDFOFButton As System.Windows.Forms.Button
     Friend WithEvents label22 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents panel3 As System.Windows.Forms.TextBox
     Friend WithEvents panel4 As System.Windows.Forms.Button
     Friend WithEvents panel75 As System.Windows.Forms.Label
-    Friend WithEvents repeatColumn As System.Windows.Forms.Panel
+    Friend WithEvents repeatColumn As System.Windows.Forms.ColumnHeader
     Friend WithEvents panel5 As System.Windows.Forms.Panel
 End Class

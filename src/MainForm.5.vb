@@ -4,15 +4,7 @@ Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
     'Declare variables and arrays.
-    Dim _currentFilePath As String, _errorLog As String, _printDocument As System.Drawing.Printing.PrintDocument,
-        _comBridge, _pendingSchedule, _cachedFileList As Object,
-        _hasError, _cancelRequested As Boolean
-    Dim _currentFilePath2, _currentExtension, _presentationPrintState, _selectedPrinter, _currentItem, _processedCount2,
-        _customRangeState, _endTime, _headerFooterState, _fontSettingsState, _orientationState, _duplexState,
-        _colorModeState, _copiesState, _activeModeIndex, _paperSourceState, _copyMode, _qualityState, _activeMode,
-        _borderState, _savedSourceIndex, _annotationState, _printRangeState, _outlineState, _bottomMargin, _outputPath,
-        _datePrintState, _backgroundPrintState, _rangeTo, _draftModeState, _alignMode, _formatName, _folderWatchState,
-        _hotFolderState As Object
+    Dim _currentFilePath2 As Object
 
     'Create file list for a node.
     Public Sub LoadNodeFiles(ByVal strNodeName As String)

@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports Microsoft.VisualBasic.CompilerServices
 Imports App.Data
 
@@ -153,6 +154,11 @@ Partial Public Class MainForm
         End If
     End Sub
 
+    Private Sub HideSecondaryPanel(sender As Object, e As EventArgs)
+        GetContentPanel2().Visible = False
+        GetModeCombo().SelectedIndex = 0
+    End Sub
+
     Private Sub SaveSheet()
 
         Try
@@ -271,6 +277,41 @@ Partial Public Class MainForm
             ' The False argument is passed to the close method only in this routine.
             If WaitForDeviceMatch() = False Then CallByName(doc, StringTable.GetString80(), CallType.Method, False)
 
+
+        Catch ex1 As Exception
+            _errorLog += StringTable.GetString353() & ex1.Message
+            _hasError = True
+
+            SetLateProperty(GetItemsListView(), CallByName(_currentItem, StringTable.GetString354(), CallType.Get, 2), ex1.Message)
+
+        End Try
+
+    End Sub
+
+    Private Sub PrintWordDocument()
+
+        Try
+            Dim doc As Object
+
+            ' Shares the automation object with PublishReport; ReleaseHandles resets its options.
+            If _comBridge Is Nothing Then
+                _comBridge = CreateObject(StringTable.GetString336(), StringTable.GetString39())
+                CallByName(_comBridge, StringTable.GetString337(), CallType.Let, _selectedPrinter)
+            End If
+
+            If CallByName(_comBridge, StringTable.GetString338(), CallType.Get) = True Then CallByName(_comBridge, StringTable.GetString338(), CallType.Let, False)
+
+            doc = CallByName(CallByName(_comBridge, StringTable.GetString339(), CallType.Get), StringTable.GetString340(), CallType.Method, _currentFilePath2)
+
+            ' The check boxes of the first tab, then the range, pages and zoom taken from its combos.
+            ApplyPrinterOptions(_comBridge)
+            ApplyBasicSettings(_comBridge)
+
+            CallByName(CallByName(doc, StringTable.GetString342(), CallType.Get), StringTable.GetString343(), CallType.Let, _qualityState)
+
+            doc.GetType().InvokeMember(StringTable.GetString344(), BindingFlags.InvokeMethod, Nothing, doc, New Object() {_duplexState, 1, _orientationState, True, _activeModeIndex, _paperSourceState, _copyMode, False}, Nothing, Nothing, New String() {StringTable.GetString345(), StringTable.GetString346(), StringTable.GetString347(), StringTable.GetString348(), StringTable.GetString349(), StringTable.GetString350(), StringTable.GetString351(), StringTable.GetString352()})
+
+            If WaitForDeviceMatch() = False Then CallByName(doc, StringTable.GetString80(), CallType.Method, False)
 
         Catch ex1 As Exception
             _errorLog += StringTable.GetString353() & ex1.Message

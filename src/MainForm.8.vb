@@ -354,6 +354,13 @@ Partial Public Class MainForm
         End
     End Sub
 
+    Private Sub OnOpenInterfaceClick(ByVal sender As Object, ByVal e As EventArgs)
+        ' Brings the window back from the tray.
+        Me.Visible = True
+        Me.WindowState = FormWindowState.Normal
+        TrayIcon.Visible = False
+    End Sub
+
     Public Sub SaveTreeToXml(ByVal tree As TreeView, ByVal path As String)
         Try
             Dim writer As New XmlTextWriter(path, System.Text.Encoding.UTF8)

@@ -77,12 +77,12 @@ Partial Class MainForm
     Friend WithEvents _loadFilesButton As System.Windows.Forms.Button
     Friend WithEvents _fileCountLabel As System.Windows.Forms.Button
     Friend WithEvents _toolStripStatusLabel2 As System.Windows.Forms.Label
-    Friend WithEvents _imageFilesCheckBox As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents _errorTraceRichTextBox As System.Windows.Forms.Panel
-    Friend WithEvents _errorLogCloseButton As System.Windows.Forms.RichTextBox
+    Friend WithEvents _imageFilesCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents _errorTraceRichTextBox As System.Windows.Forms.RichTextBox
+    Friend WithEvents _errorLogCloseButton As System.Windows.Forms.Button
     Friend WithEvents _printDocument2 As System.Windows.Forms.Button
     Friend WithEvents _webBrowser As System.Drawing.Printing.PrintDocument
-    Friend WithEvents _schedulePrinterComboBox As System.Windows.Forms.WebBrowser
+    Friend WithEvents _schedulePrinterComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents _mainSplitContainer As System.Windows.Forms.DateTimePicker
     Friend WithEvents _tableFile As System.Windows.Forms.SplitContainer
     Friend WithEvents _optionsLabel As System.Windows.Forms.Panel
@@ -90,214 +90,10 @@ Partial Class MainForm
     Friend WithEvents _taskListLabel As System.Windows.Forms.Panel
     Friend WithEvents _scheduleInPanel As System.Windows.Forms.Label
     Friend WithEvents _scheduleTaskList As System.Windows.Forms.Panel
-    Friend WithEvents _taskNameColumn As System.Windows.Forms.ListView
-    Friend WithEvents _taskImageList As System.Windows.Forms.ColumnHeader
-    Friend WithEvents _taskContextMenu As System.Windows.Forms.ImageList
-    Friend WithEvents _editScheduleMenuItem As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents _deleteTaskMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _deactivateTaskMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _schedulePanel As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _scheduleListPanel As System.Windows.Forms.Panel
-    Friend WithEvents _scheduleEditPanel As System.Windows.Forms.Panel
-    Friend WithEvents _applyScheduleButton As System.Windows.Forms.Panel
-    Friend WithEvents _cancelScheduleButton As System.Windows.Forms.Button
-    Friend WithEvents _scheduleDetailPanel As System.Windows.Forms.Button
-    Friend WithEvents _scheduleLayoutTable As System.Windows.Forms.Panel
-    Friend WithEvents _scheduleSubTable As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents _scheduleSubTable2 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents _statusColumn As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents _scheduleSubTable3 As System.Windows.Forms.ColumnHeader
-    Friend WithEvents _taskNameTextBox As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents _fileContextMenu As System.Windows.Forms.TextBox
-    Friend WithEvents _addToTaskMenuItem As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents _newTaskMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _deleteSelectedMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _moveMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _moveUpMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _moveDownMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _printOptionMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _contextSeparator As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _fileOptionsPanel As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _fileProcessingPanel As System.Windows.Forms.Panel
-    Friend WithEvents _progressBar As System.Windows.Forms.Panel
-    Friend WithEvents _progressLabel As System.Windows.Forms.ProgressBar
-    Friend WithEvents _progressStatusLabel As System.Windows.Forms.Label
-    Friend WithEvents _stopButton As System.Windows.Forms.Label
-    Friend WithEvents _processStatusLabel As System.Windows.Forms.Button
-    Friend WithEvents _fileListView As System.Windows.Forms.Label
-    Friend WithEvents _fileNameColumn As System.Windows.Forms.ListView
-    Friend WithEvents _fileStatusColumn As System.Windows.Forms.ColumnHeader
-    Friend WithEvents _filePathColumn As System.Windows.Forms.ColumnHeader
-    Friend WithEvents _mainToolStrip As System.Windows.Forms.ColumnHeader
-    Friend WithEvents _addFilesButton As System.Windows.Forms.ToolStrip
-    Friend WithEvents _toolStripSeparator7 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents _addFolderButton As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _toolStripSeparator4 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents _deleteSelectedButton As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _toolStripSeparator8 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents _emptyListButton As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _printTable As System.Windows.Forms.ToolStripButton
-    Friend WithEvents _printLayoutTable As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents _printSubTable As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents _advancePrinterSettingsButton As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents _paperOrientationComboBox As System.Windows.Forms.Button
-    Friend WithEvents _label14 As System.Windows.Forms.ComboBox
-    Friend WithEvents _label4 As System.Windows.Forms.Label
-    Friend WithEvents _label13 As System.Windows.Forms.Label
-    Friend WithEvents _paperSizeComboBox As System.Windows.Forms.Label
-    Friend WithEvents _printOptionsTabControl As System.Windows.Forms.ComboBox
-    Friend WithEvents _printOptionsTab3 As System.Windows.Forms.TabControl
-    Friend WithEvents _documentGroupBox14 As System.Windows.Forms.TabPage
-    Friend WithEvents _docLandscapeComboBox As System.Windows.Forms.GroupBox
-    Friend WithEvents _documentGroupBox4 As System.Windows.Forms.ComboBox
-    Friend WithEvents _previewPictureBox As System.Windows.Forms.GroupBox
-    Friend WithEvents _zoomDocComboBox As System.Windows.Forms.PictureBox
-    Friend WithEvents _documentGroupBox3 As System.Windows.Forms.ComboBox
-    Friend WithEvents _customPagesPanel As System.Windows.Forms.GroupBox
-    Friend WithEvents _closeCustomPagesButton As System.Windows.Forms.Panel
-    Friend WithEvents _docPageRangeTextBox As System.Windows.Forms.Button
-    Friend WithEvents _label1 As System.Windows.Forms.TextBox
-    Friend WithEvents _printRangeDocComboBox As System.Windows.Forms.Label
-    Friend WithEvents _documentGroupBox2 As System.Windows.Forms.ComboBox
-    Friend WithEvents _docPrintHiddenCheckBox As System.Windows.Forms.GroupBox
-    Friend WithEvents _docPrintDrawingsCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents _docPrintReverseCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents _docPrintBackgroundCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents _docUpdateFieldsCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents _docAllowA4CheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents _docPrintPropCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents _docDraftQualityCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents _printOptionsTab4 As System.Windows.Forms.CheckBox
-    Friend WithEvents _documentGroupBox8 As System.Windows.Forms.TabPage
-    Friend WithEvents _spreadsheetScaleComboBox As System.Windows.Forms.GroupBox
-    Friend WithEvents _documentGroupBox6 As System.Windows.Forms.ComboBox
-    Friend WithEvents _xlsMarginPanel As System.Windows.Forms.GroupBox
-    Friend WithEvents _xlsRightMarginTextBox As System.Windows.Forms.Panel
-    Friend WithEvents _xlsLeftMarginTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents _xlsBottomMarginTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents _xlsTopMarginTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents _closeXlsMarginButton As System.Windows.Forms.TextBox
-    Friend WithEvents _label6 As System.Windows.Forms.Button
-    Friend WithEvents _label5 As System.Windows.Forms.Label
-    Friend WithEvents _label3 As System.Windows.Forms.Label
-    Friend WithEvents _label2 As System.Windows.Forms.Label
-    Friend WithEvents _marginComboBox As System.Windows.Forms.Label
-    Friend WithEvents _xlsPageCVCheckBox As System.Windows.Forms.ComboBox
-    Friend WithEvents _xlsPageCHCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents _documentGroupBox13 As System.Windows.Forms.CheckBox
-    Friend WithEvents _xlsLandscapeComboBox As System.Windows.Forms.GroupBox
-    Friend WithEvents _documentGroupBox7 As System.Windows.Forms.ComboBox
-    Friend WithEvents _xlsPrintRangeComboBox As System.Windows.Forms.GroupBox
-    Friend WithEvents _documentGroupBox5 As System.Windows.Forms.ComboBox
-    Friend WithEvents _xlsHighQualityCheckBox As System.Windows.Forms.GroupBox
-    Friend WithEvents _xlsPrintGridCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents _xlsAllowA4CheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents _xlsDraftQualityCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents _printOptionsTab5 As System.Windows.Forms.CheckBox
-    Friend WithEvents _documentGroupBox10 As System.Windows.Forms.TabPage
-    Friend WithEvents _pptLandscapeComboBox As System.Windows.Forms.GroupBox
-    Friend WithEvents _documentGroupBox11 As System.Windows.Forms.ComboBox
-    Friend WithEvents _pptPreviewPictureBox As System.Windows.Forms.GroupBox
-    Friend WithEvents _pptSlidesPerSheetComboBox As System.Windows.Forms.PictureBox
-    Friend WithEvents _documentGroupBox15 As System.Windows.Forms.ComboBox
-    Friend WithEvents _pptCustomSlidesPanel As System.Windows.Forms.GroupBox
-    Friend WithEvents _closeSlideCSButton As System.Windows.Forms.Panel
-    Friend WithEvents _pptSlideRangeToTextBox As System.Windows.Forms.Button
-    Friend WithEvents _pptSlideRangeFromTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents _label11 As System.Windows.Forms.TextBox
-    Friend WithEvents _label7 As System.Windows.Forms.Label
-    Friend WithEvents _pptSlideRangeComboBox As System.Windows.Forms.Label
-    Friend WithEvents _documentGroupBox16 As System.Windows.Forms.ComboBox
-    Friend WithEvents _optPptPrintOutline As System.Windows.Forms.GroupBox
-    Friend WithEvents _optPptPrintNotesPages As System.Windows.Forms.RadioButton
-    Friend WithEvents _optPptPrintFullPage As System.Windows.Forms.RadioButton
-    Friend WithEvents _documentGroupBox9 As System.Windows.Forms.RadioButton
-    Friend WithEvents _chkPptSlideNo As System.Windows.Forms.GroupBox
-    Friend WithEvents _chkPptPrintDate As System.Windows.Forms.CheckBox
-    Friend WithEvents _documentGroupBox17 As System.Windows.Forms.CheckBox
-    Friend WithEvents _chkPptScaleToFit As System.Windows.Forms.CheckBox
-    Friend WithEvents _printOptionsTab6 As System.Windows.Forms.GroupBox
-    Friend WithEvents _textGroupPanel As System.Windows.Forms.CheckBox
-    Friend WithEvents _label10 As System.Windows.Forms.TabPage
-    Friend WithEvents _label9 As System.Windows.Forms.GroupBox
-    Friend WithEvents _textFontSizeComboBox As System.Windows.Forms.GroupBox
-    Friend WithEvents _textFontNameComboBox As System.Windows.Forms.Label
-    Friend WithEvents _openTextInWordCheckBox As System.Windows.Forms.Label
-    Friend WithEvents _documentGroupBox18 As System.Windows.Forms.ComboBox
-    Friend WithEvents _optHtmlSource As System.Windows.Forms.ComboBox
-    Friend WithEvents _optHtmlDesign As System.Windows.Forms.CheckBox
-    Friend WithEvents _menuStrip As System.Windows.Forms.GroupBox
-    Friend WithEvents _filesMenuItem As System.Windows.Forms.RadioButton
-    Friend WithEvents _addFilesMenuItem As System.Windows.Forms.RadioButton
-    Friend WithEvents _addFolderMenuItem As System.Windows.Forms.MenuStrip
-    Friend WithEvents _delSelMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _delAllMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _toolStripSeparator1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _exitMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _toolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _schedulerMenuItem As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _dirWatcherMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _errorLogMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _printLogMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _toolStripSeparator9 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _showSerMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _viewShowHidePrintOptionMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _schMenuItem As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _addNewTaskMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _toolStripSeparator11 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _removeTaskMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _toolStripSeparator10 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _setTaskStatusMenuItem As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _helpMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _helpUrlMenuItem As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _registerMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _toolStripSeparator3 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _aboutMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _tableLayoutPanel7 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _printButton As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _tableLayoutPanel9 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _tableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents _usePSCheckBox As System.Windows.Forms.Button
-    Friend WithEvents _groupBox12 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents _tableLayoutPanel3 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents _groupBox22 As System.Windows.Forms.CheckBox
-    Friend WithEvents _tempSchTree As System.Windows.Forms.GroupBox
-    Friend WithEvents _timeLeftColumn As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents _label8 As System.Windows.Forms.GroupBox
-    Friend WithEvents _label18 As System.Windows.Forms.TreeView
-    Friend WithEvents _label19 As System.Windows.Forms.ColumnHeader
-    Friend WithEvents _tableLayoutPanel16 As System.Windows.Forms.Label
-    Friend WithEvents _label20 As System.Windows.Forms.Label
-    Friend WithEvents _tableLayoutPanel17 As System.Windows.Forms.Label
-    Friend WithEvents _label12 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents _repeatSchListView As System.Windows.Forms.Label
-    Friend WithEvents _columnHeader5 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents _closePrintOptionButton As System.Windows.Forms.Label
-    Friend WithEvents _removeAllTaskMenuItem As System.Windows.Forms.ListView
-    Friend WithEvents _activateAllTaskMenuItem As System.Windows.Forms.ColumnHeader
-    Friend WithEvents _triggerColumn As System.Windows.Forms.Button
-    Friend WithEvents _selectAllMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _tableLayoutPanel18 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _schFolderTextBox As System.Windows.Forms.ColumnHeader
-    Friend WithEvents _schFolderCheckBox As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _addSchFolderButton As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents _tableLayoutPanel19 As System.Windows.Forms.TextBox
-    Friend WithEvents _schFilesCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents _addSchFilesButton As System.Windows.Forms.Button
-    Friend WithEvents _label21 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents _useFileOSCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents _tabPage1 As System.Windows.Forms.Button
-    Friend WithEvents _groupBox20 As System.Windows.Forms.Label
-    Friend WithEvents _viewPDFFilesCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents _tableLayoutPanel20 As System.Windows.Forms.TabPage
-    Friend WithEvents _pdfOutputFolderTextBox As System.Windows.Forms.GroupBox
-    Friend WithEvents _browsePDFOFButton As System.Windows.Forms.CheckBox
-    Friend WithEvents _label22 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents _panel3 As System.Windows.Forms.TextBox
-    Friend WithEvents _panel4 As System.Windows.Forms.Button
-    Friend WithEvents _panel75 As System.Windows.Forms.Label
-    Friend WithEvents _repeatColumn As System.Windows.Forms.Panel
-    Friend WithEvents _panel5 As System.Windows.Forms.Panel
+    Friend WithEvents _taskNameColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _taskImageList As System.Windows.Forms.ImageList
+    Friend WithEvents _taskContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents _editScheduleMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _panel6 As System.Windows.Forms.Panel
     Friend WithEvents _panel10 As System.Windows.Forms.ColumnHeader
     Friend WithEvents _panel8 As System.Windows.Forms.Panel
@@ -310,16 +106,16 @@ Partial Class MainForm
     Friend WithEvents _hotListPanel As System.Windows.Forms.SplitContainer
     Friend WithEvents _hotFolderTreeView As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents _hotFolderListView As System.Windows.Forms.Panel
-    Friend WithEvents _hotFolderNameColumn As System.Windows.Forms.Panel
-    Friend WithEvents _fileTypesColumn As System.Windows.Forms.TreeView
-    Friend WithEvents _printerColumn As System.Windows.Forms.ListView
+    Friend WithEvents _hotFolderNameColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _fileTypesColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents _printerColumn As System.Windows.Forms.ColumnHeader
     Friend WithEvents _moveToColumn As System.Windows.Forms.ColumnHeader
     Friend WithEvents _hotStatusColumn As System.Windows.Forms.ColumnHeader
     Friend WithEvents _printInColumn As System.Windows.Forms.ColumnHeader
     Friend WithEvents _hotEditPanel As System.Windows.Forms.ColumnHeader
     Friend WithEvents _tableLayoutPanel11 As System.Windows.Forms.ColumnHeader
     Friend WithEvents _tableLayoutPanel21 As System.Windows.Forms.ColumnHeader
-    Friend WithEvents _hotCancelButton As System.Windows.Forms.Panel
+    Friend WithEvents _hotCancelButton As System.Windows.Forms.Button
     Friend WithEvents _addToHotListButton As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents _tableLayoutPanel22 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents _hotPrinterComboBox As System.Windows.Forms.Button
@@ -327,7 +123,7 @@ Partial Class MainForm
     Friend WithEvents _tableLayoutPanel23 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents _label24 As System.Windows.Forms.ComboBox
     Friend WithEvents _directoryPathTextBox As System.Windows.Forms.Label
-    Friend WithEvents _browseButton As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents _browseButton As System.Windows.Forms.Button
     Friend WithEvents _tableLayoutPanel24 As System.Windows.Forms.Label
     Friend WithEvents _tableLayoutPanel25 As System.Windows.Forms.TextBox
     Friend WithEvents _tableLayoutPanel26 As System.Windows.Forms.Button
@@ -344,7 +140,7 @@ Partial Class MainForm
     Friend WithEvents _moveToFolderButton As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents _panel15 As System.Windows.Forms.Label
     Friend WithEvents _moveToFolderRadioButton As System.Windows.Forms.TextBox
-    Friend WithEvents _deleteRadioButton As System.Windows.Forms.Button
+    Friend WithEvents _deleteRadioButton As System.Windows.Forms.RadioButton
     Friend WithEvents _panel17 As System.Windows.Forms.Panel
     Friend WithEvents _label28 As System.Windows.Forms.RadioButton
     Friend WithEvents _panel18 As System.Windows.Forms.RadioButton
@@ -357,7 +153,7 @@ Partial Class MainForm
     Friend WithEvents _hotFolderInTable As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _panel9 As System.Windows.Forms.Panel
     Friend WithEvents _toolStrip4 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents _newHotFolderButton As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents _newHotFolderButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents _toolStripSeparator14 As System.Windows.Forms.Panel
     Friend WithEvents _hotFolderTimer As System.Windows.Forms.ToolStrip
     Friend WithEvents _label29 As System.Windows.Forms.ToolStripButton
@@ -367,15 +163,15 @@ Partial Class MainForm
     Friend WithEvents _batchPrinterLabel As System.Windows.Forms.NumericUpDown
     Friend WithEvents _timerTimeTextBox As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents _contextMenuStrip2 As System.Windows.Forms.Label
-    Friend WithEvents _editHotFolderMenuItem As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents _deleteHotFolderMenuItem As System.Windows.Forms.TextBox
+    Friend WithEvents _editHotFolderMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _deleteHotFolderMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _deactivateHotFolderMenuItem As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents _hotFolderTextBox As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _timeColumn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _timeColumn As System.Windows.Forms.ColumnHeader
     Friend WithEvents _panel1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _panel2 As System.Windows.Forms.TextBox
     Friend WithEvents _minuteColumn As System.Windows.Forms.ColumnHeader
-    Friend WithEvents _viewLogButton As System.Windows.Forms.Panel
+    Friend WithEvents _viewLogButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents _toolStripSeparator12 As System.Windows.Forms.Panel
     Friend WithEvents _removeTask1MenuItem As System.Windows.Forms.ColumnHeader
     Friend WithEvents _removeAllTask1MenuItem As System.Windows.Forms.ToolStripButton
@@ -387,7 +183,7 @@ Partial Class MainForm
     Friend WithEvents _toolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _hotFolderStatusMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _toolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _hotFolderMenuItem As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents _hotFolderMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _toolStripSeparator16 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _removeHotFolder1MenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _toolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
@@ -395,19 +191,19 @@ Partial Class MainForm
     Friend WithEvents _toolStripMenuItem8 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _viewLogMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _newHotFolder1MenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _createDateColumn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _createDateColumn As System.Windows.Forms.ColumnHeader
     Friend WithEvents _treeFiles As System.Windows.Forms.ToolStripButton
     Friend WithEvents _treeFolder As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _notifyIcon As System.Windows.Forms.ColumnHeader
-    Friend WithEvents _contextMenuStrip3 As System.Windows.Forms.TreeView
-    Friend WithEvents _openInterfaceMenuItem As System.Windows.Forms.TreeView
-    Friend WithEvents _shutdownMenuItem As System.Windows.Forms.NotifyIcon
-    Friend WithEvents _ctxTaskMenuItem As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents _contextMenuStrip3 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents _openInterfaceMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _shutdownMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _ctxTaskMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _toolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _ctxHotFolderMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _toolStripMenuItem10 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _toolStripSeparator15 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _confirmCheckBox As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _confirmCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents _panel12 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _label31 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _repeatMinutesTextBox As System.Windows.Forms.CheckBox
