@@ -1,0 +1,75 @@
+Imports System.Reflection
+
+''' <summary>
+''' Opens the main window as the program builds it, on files of the test's own, and answers the
+''' message boxes its code shows.
+''' </summary>
+Public Module Support
+
+    ''' <summary>
+    ''' The program's main form (My.Forms.MainForm), its saved tasks and hot folders pointed at
+    ''' files in a new temporary folder, shown so that its Load handler runs.
+    ''' </summary>
+    Public Function OpenMainForm(Optional folder As String = Nothing) As MainForm
+        If folder Is Nothing Then folder = NewFolder()
+        Dim form As MainForm = App.Ui.My.MyProject.Forms.MainForm
+        SetField(form, "_currentNodeKey", Path.Combine(folder, "tasks.xml"))
+        SetField(form, "_currentFolderPath", Path.Combine(folder, "hotfolders.xml"))
+        form.Show()
+        Application.DoEvents()
+        Return form
+    End Function
+
+    Public Sub CloseMainForm()
+        App.Ui.My.MyProject.Forms.MainForm.Dispose()
+        App.Ui.My.MyProject.Forms.MainForm = Nothing
+    End Sub
+
+    Public Function NewFolder() As String
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "appui-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Return folder
+    End Function
+
+    Public Function GetField(target As Object, name As String) As Object
+        Return target.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(target)
+    End Function
+
+    Public Sub SetField(target As Object, name As String, value As Object)
+        target.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).SetValue(target, value)
+    End Sub
+
+    ''' <summary>
+    ''' Calls a method of the form, private ones included.
+    ''' </summary>
+    Public Function Run(target As Object, name As String, ParamArray args As Object()) As Object
+        Return target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, args)
+    End Function
+
+    ''' <summary>
+    ''' Runs the action while a timer answers every message box it opens; returns their texts.
+    ''' </summary>
+    Public Function Answering(answer As DialogResult, action As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each open As Form In Application.OpenForms
+                                       If open.GetType().Name = "MessageBoxForm" AndAlso open.Visible Then
+                                           texts.Add(CStr(open.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(open)))
+                                           open.DialogResult = answer
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            action()
+            Application.DoEvents()
+        Finally
+            timer.Stop()
+            timer.Dispose()
+        End Try
+        Return texts
+    End Function
+
+End Module
