@@ -431,6 +431,8 @@ Partial Public Class MainForm
 
     Public Sub OnNodeMenuClick(ByVal sender As Object, ByVal e As EventArgs)
         Try
+            ' OpenEntry opens the selected task, so the clicked task's row is selected first.
+            GetEntryListView().Items(CallByName(sender, StringTable.GetString227(), CallType.Get).ToString()).Selected = True
             CaptureSelection(GetSourceListView())
             OpenEntry(CStr(CallByName(sender, StringTable.GetString227(), CallType.Get)), True)
         Catch ex As Exception
@@ -450,14 +452,16 @@ Partial Public Class MainForm
 
     Public Sub CheckItemsFromList(ByVal itemList As String)
         Try
-            ' The -1 limit keeps every part. Each non-skipped part must be a valid list index; a
-            ' bad part throws, is logged, and the remaining parts stay unchecked.
+            ' The -1 limit keeps every part. Each non-skipped part names a list item by its text,
+            ' as GetCheckedItemName stored it, and that item is checked.
             Dim parts() As Object = Split(itemList, StringTable.GetString199(), -1, CompareMethod.Binary)
             Dim lastIndex As Integer = parts.Length - 1
             Dim position As Integer
             For position = 0 To lastIndex
                 If parts(position) <> StringTable.GetString39() Then
-                    GetListView().Items(CInt(parts(position))).Checked = True
+                    For Each item As ListViewItem In GetListView().Items
+                        If item.Text = parts(position) Then item.Checked = True
+                    Next
                 End If
             Next
         Catch ex As Exception

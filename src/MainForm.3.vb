@@ -64,6 +64,7 @@ Partial Public Class MainForm
                         .Items(insertIndex).SubItems.Add(StringTable.GetString39())
                         .Items(insertIndex).SubItems.Add(_activeTaskName & StringTable.GetString260() & checkedName)
                         .Items(insertIndex).SubItems.Add(checkedName)
+                        .Items(insertIndex).SubItems.Add(GetTreeView().Nodes(GetTreeView().Nodes.Count - 1).Nodes(5).Nodes(0).Text)
                         .Items(insertIndex).BackColor = Color.MediumSeaGreen
                         .Items(insertIndex).ForeColor = Color.White
                         Exit For
@@ -78,6 +79,7 @@ Partial Public Class MainForm
                     .Items(.Items.Count - 1).SubItems.Add(StringTable.GetString39())
                     .Items(.Items.Count - 1).SubItems.Add(_activeTaskName & StringTable.GetString260() & checkedName)
                     .Items(.Items.Count - 1).SubItems.Add(checkedName)
+                    .Items(.Items.Count - 1).SubItems.Add(GetTreeView().Nodes(GetTreeView().Nodes.Count - 1).Nodes(5).Nodes(0).Text)
                     .Items(.Items.Count - 1).BackColor = Color.MediumSeaGreen
                     .Items(.Items.Count - 1).ForeColor = Color.White
                 End If

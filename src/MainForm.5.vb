@@ -70,13 +70,13 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    'Show the context menu when right-clicking on a file.
+    'Show the context menu when right-clicking on a task.
     Private Sub OnListMouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         'Get correct mouse click.
-        If e.Button = Windows.Forms.MouseButtons.Right And GetListView().SelectedItems.Count > 0 Then
+        If e.Button = Windows.Forms.MouseButtons.Right And GetEntryListView().SelectedItems.Count > 0 Then
             ' Nothing when the click falls between items. The menu is shown anyway, because an
             ' item is selected.
-            Dim hitTest As ListViewItem = GetListView().GetItemAt(e.X, e.Y)
+            Dim hitTest As ListViewItem = GetEntryListView().GetItemAt(e.X, e.Y)
             'Update context menu items.
             If hitTest IsNot Nothing Then
                 ' If the status matches neither case, the menu item keeps the text from its last
@@ -89,7 +89,7 @@ Partial Public Class MainForm
                 End Select
             End If
             'Display context menu.
-            GetContextMenu().Show(GetListView(), e.X, e.Y)
+            GetContextMenu().Show(GetEntryListView(), e.X, e.Y)
         End If
     End Sub
 

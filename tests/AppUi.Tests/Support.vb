@@ -1,9 +1,12 @@
 Imports System.Reflection
+Imports Xunit
 
 ''' <summary>
 ''' Opens the main window as the program builds it, on files of the test's own, and answers the
 ''' message boxes its code shows.
 ''' </summary>
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 Public Module Support
 
     ''' <summary>
