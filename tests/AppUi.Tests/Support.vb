@@ -75,4 +75,29 @@ Public Module Support
         Return texts
     End Function
 
+    ''' <summary>
+    ''' Runs the action while a timer waits for a modal window of the given type, hands it to
+    ''' inside and then closes it.
+    ''' </summary>
+    Public Sub DuringDialog(dialogType As Type, action As Action, inside As Action(Of Form))
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each open As Form In Application.OpenForms
+                                       If open.GetType() Is dialogType AndAlso open.Visible Then
+                                           timer.Stop()
+                                           inside(open)
+                                           open.Close()
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Stop()
+            timer.Dispose()
+        End Try
+    End Sub
+
 End Module
