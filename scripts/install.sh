@@ -1,11 +1,15 @@
 #!/usr/bin/env bash
 # Installs what the program and its tests need on Debian (run as root): Mono with WinForms,
-# Xvfb for a display, CUPS with the PDF printer, and the .NET SDK's build of the projects.
+# Xvfb for a display, CUPS with the PDF printer; then starts CUPS and makes the PDF queue the
+# default printer. The .NET SDK (dotnet) builds the projects.
 set -euo pipefail
 export DEBIAN_FRONTEND=noninteractive
 apt-get update -qq
 apt-get install -y -qq mono-complete xvfb cups printer-driver-cups-pdf >/dev/null
-# CUPS with the PDF queue as the default printer.
-if ! pgrep -x cupsd >/dev/null; then /usr/sbin/cupsd; sleep 2; fi
+if ! lpstat -r >/dev/null 2>&1; then
+  /usr/sbin/cupsd
+  for _ in $(seq 1 20); do lpstat -r >/dev/null 2>&1 && break; sleep 0.5; done
+fi
 lpadmin -p PDF -v cups-pdf:/ -E -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
 lpadmin -d PDF
+lpstat -d
