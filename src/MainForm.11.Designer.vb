@@ -619,7 +619,9 @@ Partial Class MainForm
         'GetSplitView
         '
         Me.GetSplitView.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.GetSplitView.SplitterDistance = 560
+        Me.GetSplitView.Size = New System.Drawing.Size(1000, 626)
+        Me.GetSplitView.FixedPanel = System.Windows.Forms.FixedPanel.Panel2
+        Me.GetSplitView.SplitterDistance = 620
         '
         '_mainTable
         '
@@ -1408,6 +1410,8 @@ Partial Class MainForm
         '
         Me.GetInnerSplitView.Dock = System.Windows.Forms.DockStyle.Fill
         Me.GetInnerSplitView.Orientation = System.Windows.Forms.Orientation.Horizontal
+        Me.GetInnerSplitView.Size = New System.Drawing.Size(376, 626)
+        Me.GetInnerSplitView.SplitterDistance = 320
         '
         '_scheduleMainPanel
         '
@@ -2018,10 +2022,10 @@ Partial Class MainForm
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1000, 700)
-        Me.Controls.Add(Me.menuStrip)
-        Me.Controls.Add(Me.CommandToolStrip)
-        Me.Controls.Add(Me._statusStrip)
         Me.Controls.Add(Me.GetSplitView)
+        Me.Controls.Add(Me._statusStrip)
+        Me.Controls.Add(Me.CommandToolStrip)
+        Me.Controls.Add(Me.menuStrip)
         Me.MainMenuStrip = Me.menuStrip
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = Global.App.Data.StringTable.GetString554()
