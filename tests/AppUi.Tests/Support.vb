@@ -54,24 +54,12 @@ Public Module Support
     ''' </summary>
     Public Function Answering(answer As DialogResult, action As Action) As List(Of String)
         Dim texts As New List(Of String)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   For Each open As Form In Application.OpenForms
-                                       If open.GetType().Name = "MessageBoxForm" AndAlso open.Visible Then
-                                           texts.Add(CStr(open.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(open)))
-                                           open.DialogResult = answer
-                                           Exit For
-                                       End If
-                                   Next
-                               End Sub
-        timer.Start()
-        Try
-            action()
-            Application.DoEvents()
-        Finally
-            timer.Stop()
-            timer.Dispose()
-        End Try
+        Watching(action, Sub()
+                             Dim box = OpenDialog(Function(f) f.GetType().Name = "MessageBoxForm")
+                             If box Is Nothing Then Return
+                             texts.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)))
+                             box.DialogResult = answer
+                         End Sub)
         Return texts
     End Function
 
@@ -80,20 +68,30 @@ Public Module Support
     ''' inside and then closes it.
     ''' </summary>
     Public Sub DuringDialog(dialogType As Type, action As Action, inside As Action(Of Form))
+        Dim done As Boolean = False
+        Watching(action, Sub()
+                             Dim window = OpenDialog(Function(f) f.GetType() Is dialogType)
+                             If window Is Nothing OrElse done Then Return
+                             done = True
+                             inside(window)
+                             window.Close()
+                         End Sub)
+    End Sub
+
+    Private Function OpenDialog(match As Func(Of Form, Boolean)) As Form
+        Return Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso match(f))
+    End Function
+
+    ''' <summary>
+    ''' Runs the action while a timer on this thread calls onTick every 50 ms; modal loops pump it.
+    ''' </summary>
+    Private Sub Watching(action As Action, onTick As Action)
         Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   For Each open As Form In Application.OpenForms
-                                       If open.GetType() Is dialogType AndAlso open.Visible Then
-                                           timer.Stop()
-                                           inside(open)
-                                           open.Close()
-                                           Exit For
-                                       End If
-                                   Next
-                               End Sub
+        AddHandler timer.Tick, Sub() onTick()
         timer.Start()
         Try
             action()
+            Application.DoEvents()
         Finally
             timer.Stop()
             timer.Dispose()
