@@ -22,9 +22,10 @@ Namespace Global.GetAllFiles
             If Not Directory.Exists(path) Then Return Nothing
             Dim searchOption As SearchOption = If(directoryOption = DirectoryOption.AllDirectories, SearchOption.AllDirectories, SearchOption.TopDirectoryOnly)
             Dim found As New List(Of String)
-            For Each pattern As String In patterns.Split(New String() {StringTable.GetString200()}, StringSplitOptions.RemoveEmptyEntries)
-                If pattern.Trim() = String.Empty Then Continue For
-                For Each file As String In Directory.GetFiles(path, pattern.Trim(), searchOption)
+            For Each part As String In patterns.Split(New String() {StringTable.GetString200()}, StringSplitOptions.RemoveEmptyEntries)
+                Dim pattern As String = part.Trim()
+                If pattern = String.Empty Then Continue For
+                For Each file As String In Directory.GetFiles(path, pattern, searchOption)
                     If Not found.Contains(file) Then found.Add(file)
                 Next
             Next
