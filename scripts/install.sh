@@ -6,9 +6,11 @@ set -euo pipefail
 export DEBIAN_FRONTEND=noninteractive
 apt-get update -qq
 apt-get install -y -qq mono-complete xvfb cups printer-driver-cups-pdf >/dev/null
-if ! lpstat -r >/dev/null 2>&1; then
+# lpstat -r exits 0 whether or not the scheduler runs: read what it prints.
+cups_up() { lpstat -r 2>/dev/null | grep -q '^scheduler is running'; }
+if ! cups_up; then
   /usr/sbin/cupsd
-  for _ in $(seq 1 20); do lpstat -r >/dev/null 2>&1 && break; sleep 0.5; done
+  for _ in $(seq 1 20); do cups_up && break; sleep 0.5; done
 fi
 lpadmin -p PDF -v cups-pdf:/ -E -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
 lpadmin -d PDF
