@@ -5,8 +5,10 @@ Namespace Global
     ''' </summary>
     Public Class BackgroundImages
 
+        Private Shared ReadOnly BlankImage As System.Drawing.Image = New System.Drawing.Bitmap(16, 16)
+
         Private Shared Function Blank() As System.Drawing.Image
-            Return New System.Drawing.Bitmap(16, 16)
+            Return BlankImage
         End Function
 
         Public Shared ReadOnly Property PrinterNormal As System.Drawing.Image

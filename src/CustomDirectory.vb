@@ -21,12 +21,12 @@ Namespace Global.GetAllFiles
         Public Shared Function GetFiles(path As String, patterns As String, directoryOption As DirectoryOption) As String()
             If Not Directory.Exists(path) Then Return Nothing
             Dim searchOption As SearchOption = If(directoryOption = DirectoryOption.AllDirectories, SearchOption.AllDirectories, SearchOption.TopDirectoryOnly)
-            Dim found As New List(Of String)
+            Dim found As New List(Of String), seen As New HashSet(Of String)
             For Each part As String In patterns.Split(New String() {StringTable.GetString200()}, StringSplitOptions.RemoveEmptyEntries)
                 Dim pattern As String = part.Trim()
                 If pattern = String.Empty Then Continue For
                 For Each file As String In Directory.GetFiles(path, pattern, searchOption)
-                    If Not found.Contains(file) Then found.Add(file)
+                    If seen.Add(file) Then found.Add(file)
                 Next
             Next
             Return found.ToArray()

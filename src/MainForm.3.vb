@@ -54,6 +54,7 @@ Partial Public Class MainForm
                 Dim targetSeconds As String = DateDiff(DateInterval.Second, Now, Date.Parse(_activeTaskName)).ToString
                 Dim insertIndex As Integer = 0
                 Dim checkedName As String = GetCheckedItemName()
+                Dim createdText As String = GetTreeView().Nodes(GetTreeView().Nodes.Count - 1).Nodes(5).Nodes(0).Text
                 ' This keeps the list ordered by seconds until start. For example, with items due
                 ' in 60 s and 300 s, a job due in 120 s goes in at index 1.
                 For Each item As ListViewItem In GetJobListView().Items
@@ -64,7 +65,7 @@ Partial Public Class MainForm
                         .Items(insertIndex).SubItems.Add(StringTable.GetString39())
                         .Items(insertIndex).SubItems.Add(_activeTaskName & StringTable.GetString260() & checkedName)
                         .Items(insertIndex).SubItems.Add(checkedName)
-                        .Items(insertIndex).SubItems.Add(GetTreeView().Nodes(GetTreeView().Nodes.Count - 1).Nodes(5).Nodes(0).Text)
+                        .Items(insertIndex).SubItems.Add(createdText)
                         .Items(insertIndex).BackColor = Color.MediumSeaGreen
                         .Items(insertIndex).ForeColor = Color.White
                         Exit For
@@ -79,7 +80,7 @@ Partial Public Class MainForm
                     .Items(.Items.Count - 1).SubItems.Add(StringTable.GetString39())
                     .Items(.Items.Count - 1).SubItems.Add(_activeTaskName & StringTable.GetString260() & checkedName)
                     .Items(.Items.Count - 1).SubItems.Add(checkedName)
-                    .Items(.Items.Count - 1).SubItems.Add(GetTreeView().Nodes(GetTreeView().Nodes.Count - 1).Nodes(5).Nodes(0).Text)
+                    .Items(.Items.Count - 1).SubItems.Add(createdText)
                     .Items(.Items.Count - 1).BackColor = Color.MediumSeaGreen
                     .Items(.Items.Count - 1).ForeColor = Color.White
                 End If

@@ -9,6 +9,8 @@ Imports Xunit
 
 Public Module Support
 
+    Private Const AnyMember As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+
     ''' <summary>
     ''' The program's main form (My.Forms.MainForm), its saved tasks and hot folders pointed at
     ''' files in a new temporary folder, shown so that its Load handler runs.
@@ -35,18 +37,18 @@ Public Module Support
     End Function
 
     Public Function GetField(target As Object, name As String) As Object
-        Return target.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(target)
+        Return target.GetType().GetField(name, AnyMember).GetValue(target)
     End Function
 
     Public Sub SetField(target As Object, name As String, value As Object)
-        target.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).SetValue(target, value)
+        target.GetType().GetField(name, AnyMember).SetValue(target, value)
     End Sub
 
     ''' <summary>
     ''' Calls a method of the form, private ones included.
     ''' </summary>
     Public Function Run(target As Object, name As String, ParamArray args As Object()) As Object
-        Return target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, args)
+        Return target.GetType().GetMethod(name, AnyMember).Invoke(target, args)
     End Function
 
     ''' <summary>
