@@ -48,9 +48,8 @@ Public Class FileSearchForm
 
                     With lstFiles
 
-                        ' The list is cleared only when exactly one task is selected; otherwise
-                        ' these rows are appended to those already shown.
-                        If lstTasks.SelectedItems.Count = 1 Then .Items.Clear()
+                        ' Only one task's files are shown, so the rows of the last one shown go.
+                        .Items.Clear()
 
                         For Each f As TreeNode In task.Nodes(0).Nodes
 

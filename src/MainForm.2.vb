@@ -147,8 +147,10 @@ Partial Public Class MainForm
 
     Public Sub OnStatusMenuClick(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            ' The list item is found by the key stored on the clicked menu item. An unknown key
+            ' The list item is found by the key stored on the clicked menu item and made the only
+            ' selected one, as SetItemStatus works on the first selected item. An unknown key
             ' gives Nothing, the Selected assignment throws, and the catch logs it.
+            GetEntryListView().SelectedItems.Clear()
             GetEntryListView().Items(CallByName(sender, StringTable.GetString227(), CallType.Get).ToString()).Selected = True
             ' ToString on a menu item returns its Text, so the choice rests on the prefix
             ' RebuildMenus put in front of the entry text.
@@ -188,7 +190,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub OnItemDoubleClick(ByVal sender As Object, ByVal e As EventArgs)
-        OpenEntry(GetEntryListView().SelectedItems(0).Text, False)
+        OpenEntry(GetEntryListView().SelectedItems(0).Name, False)
     End Sub
 
     Public Sub OpenEntry(ByVal entryName As String, ByVal appendDragged As Boolean)
@@ -196,8 +198,8 @@ Partial Public Class MainForm
             GetEditorSplit().Panel2Collapsed = True
             GetEditorLayout().RowStyles(1).Height = 0
             GetModeLabel().Text = StringTable.GetString231()
-            ' Remembered for the edit branch of OnSaveClick.
-            _lastItem = GetEntryListView().SelectedItems(0)
+            ' The task keyed by entryName, remembered for the edit branch of OnSaveClick.
+            _lastItem = GetEntryListView().Items(entryName)
             ' Each job root holds five children, each with the value in its first child: 0 the
             ' file tree, 1 the combo text, 2 the date, 3 the checked index list, 4 the status.
             For Each node As TreeNode In GetTreeView().Nodes
@@ -296,7 +298,9 @@ Partial Public Class MainForm
 
     Public Sub OnFilterMenuClick(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            ' The clicked item's text is passed on as the name shown in the confirmation.
+            ' The clicked item's text is passed on as the name shown in the confirmation. Its task
+            ' is made the only selected one, as DeleteEntry removes the first selected item.
+            GetEntryListView().SelectedItems.Clear()
             GetEntryListView().Items(CallByName(sender, StringTable.GetString227(), CallType.Get).ToString()).Selected = True
             DeleteEntry(sender.ToString)
         Catch ex As Exception
@@ -349,6 +353,8 @@ Partial Public Class MainForm
                 End If
             ElseIf GetModeLabel().Text = StringTable.GetString231() Then
                 Try
+                    ' Read first: with nothing checked this throws before the task is changed.
+                    Dim checkedName As String = GetCheckedItemName()
                     For Each node As TreeNode In GetTreeView().Nodes
                         If node.Text = _lastItem.Text Then
                             ' The node Name, the date child and _lastItem.Name must match, because
@@ -358,7 +364,7 @@ Partial Public Class MainForm
                             node.Text = GetPathTextBox().Text.Replace(StringTable.GetString241(), StringTable.GetString39())
                             node.Nodes(1).Nodes(0).Text = GetSecondComboBox().Text
                             node.Nodes(2).Nodes(0).Text = CStr(DateAdd(DateInterval.Minute, 1, GetEndDatePicker().Value))
-                            node.Nodes(3).Nodes(0).Text = GetCheckedItemName()
+                            node.Nodes(3).Nodes(0).Text = checkedName
                             ' Old child 0 is removed and the edited tree is inserted at index 0,
                             ' so the five-child layout keeps its order.
                             node.Nodes(0).Remove()
@@ -366,7 +372,7 @@ Partial Public Class MainForm
                             _lastItem.Text = GetPathTextBox().Text.Replace(StringTable.GetString241(), StringTable.GetString39())
                             _lastItem.Name = CStr(DateAdd(DateInterval.Minute, 1, GetEndDatePicker().Value))
                             _lastItem.SubItems(3).Text = StringTable.GetString244() & _lastItem.Name
-                            _lastItem.SubItems(4).Text = GetCheckedItemName()
+                            _lastItem.SubItems(4).Text = checkedName
                             _lastItem.SubItems(5).Text = DateTime.Now.ToString
                             GetSaveTimer().Start()
                             Exit For
@@ -431,8 +437,6 @@ Partial Public Class MainForm
 
     Public Sub OnNodeMenuClick(ByVal sender As Object, ByVal e As EventArgs)
         Try
-            ' OpenEntry opens the selected task, so the clicked task's row is selected first.
-            GetEntryListView().Items(CallByName(sender, StringTable.GetString227(), CallType.Get).ToString()).Selected = True
             CaptureSelection(GetSourceListView())
             OpenEntry(CStr(CallByName(sender, StringTable.GetString227(), CallType.Get)), True)
         Catch ex As Exception
@@ -452,8 +456,10 @@ Partial Public Class MainForm
 
     Public Sub CheckItemsFromList(ByVal itemList As String)
         Try
-            ' The -1 limit keeps every part. Each non-skipped part names a list item by its text,
-            ' as GetCheckedItemName stored it, and that item is checked.
+            ' Items checked for a task opened before are cleared first. The -1 limit keeps every
+            ' part. Each non-skipped part names a list item by its text, as GetCheckedItemName
+            ' stored it, and that item is checked.
+            UncheckItemRange(0, GetListView().Items.Count - 1)
             Dim parts() As Object = Split(itemList, StringTable.GetString199(), -1, CompareMethod.Binary)
             Dim lastIndex As Integer = parts.Length - 1
             Dim position As Integer

@@ -36,6 +36,8 @@ Partial Public Class MainForm
             End If
         Next
         Try
+            ' Read first: with nothing checked this throws before any node is added.
+            Dim checkedName As String = GetCheckedItemName()
             With GetTreeView()
                 .Nodes.Add(_activeTaskName, jobName, 11, 11)
                 .Nodes(.Nodes.Count - 1).Nodes.Add(NavigationTreeView().Nodes(0).Clone())
@@ -44,7 +46,7 @@ Partial Public Class MainForm
                 .Nodes(.Nodes.Count - 1).Nodes.Add(StringTable.GetString258(), StringTable.GetString258(), 11, 11)
                 .Nodes(.Nodes.Count - 1).Nodes(.Nodes(.Nodes.Count - 1).Nodes.Count - 1).Nodes.Add(_activeTaskName, _activeTaskName, 11, 11)
                 .Nodes(.Nodes.Count - 1).Nodes.Add(StringTable.GetString124(), StringTable.GetString124(), 11, 11)
-                .Nodes(.Nodes.Count - 1).Nodes(.Nodes(.Nodes.Count - 1).Nodes.Count - 1).Nodes.Add(GetCheckedItemName(), GetCheckedItemName(), 11, 11)
+                .Nodes(.Nodes.Count - 1).Nodes(.Nodes(.Nodes.Count - 1).Nodes.Count - 1).Nodes.Add(checkedName, checkedName, 11, 11)
                 .Nodes(.Nodes.Count - 1).Nodes.Add(StringTable.GetString116(), StringTable.GetString116(), 11, 11)
                 .Nodes(.Nodes.Count - 1).Nodes(.Nodes(.Nodes.Count - 1).Nodes.Count - 1).Nodes.Add(StringTable.GetString218(), StringTable.GetString218(), 11, 11)
                 .Nodes(.Nodes.Count - 1).Nodes.Add(StringTable.GetString259(), StringTable.GetString259(), 11, 11)
@@ -53,7 +55,6 @@ Partial Public Class MainForm
             With GetJobListView()
                 Dim targetSeconds As String = DateDiff(DateInterval.Second, Now, Date.Parse(_activeTaskName)).ToString
                 Dim insertIndex As Integer = 0
-                Dim checkedName As String = GetCheckedItemName()
                 Dim createdText As String = GetTreeView().Nodes(GetTreeView().Nodes.Count - 1).Nodes(5).Nodes(0).Text
                 ' This keeps the list ordered by seconds until start. For example, with items due
                 ' in 60 s and 300 s, a job due in 120 s goes in at index 1.
@@ -88,9 +89,9 @@ Partial Public Class MainForm
                 GetScheduleTimer().Start()
             End With
         Catch ex As Exception
-            ' The error is only logged. Finally still saves and rebuilds, and the function returns
-            ' True.
+            ' The error is logged and the add reports failure; Finally still saves and rebuilds.
             _errorLog = _errorLog & StringTable.GetString261() & ex.Message
+            Return False
         Finally
             GetMainSplitContainer().Panel2Collapsed = False
             SaveTreeToXml(GetTreeView(), _currentNodeKey)

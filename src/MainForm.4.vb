@@ -106,6 +106,8 @@ Partial Public Class MainForm
                                     Catch ex As Exception
                                         MsgBox(ex.Message)
                                     End Try
+                                    ' The other rows go on counting down.
+                                    StartTimers()
                                 End If
                             Else
                                 ' Without confirmation, the same steps run at once.

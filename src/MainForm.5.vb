@@ -288,12 +288,14 @@ Partial Public Class MainForm
                 If objRegistryKey Is Nothing Then
                     objRegistryKey = objRegistry.CreateSubKey(StringTable.GetString296())
                 End If
+                objRegistry.Close()
                 objRegistry = objRegistryKey
                 objRegistryKey = objRegistry.OpenSubKey(StringTable.GetString297(), True)
                 'Creates the key if it's not already existing.
                 If objRegistryKey Is Nothing Then
                     objRegistryKey = objRegistry.CreateSubKey(StringTable.GetString297())
                 End If
+                objRegistry.Close()
                 objRegistry = objRegistryKey
                 'Grabs SubKey Names.
                 strPrinters = objRegistry.GetSubKeyNames()
@@ -304,9 +306,8 @@ Partial Public Class MainForm
                 'Begins the loop
                 For intCount = 0 To strPrinters.Length - 1
                     strPrinterName = strPrinters(intCount)
-                    If (Not strPrinterName.StartsWith(StringTable.GetString298()) Or Not strPrinterName.StartsWith(StringTable.GetString299()) Or Not strPrinterName.StartsWith(StringTable.GetString300()) Or Not strPrinterName.StartsWith(StringTable.GetString301()) Or Not strPrinterName.StartsWith(StringTable.GetString302()) Or Not strPrinterName.StartsWith(StringTable.GetString303()) Or Not strPrinterName.StartsWith(StringTable.GetString304()) Or Not strPrinterName.StartsWith(StringTable.GetString305()) Or Not strPrinterName.StartsWith(StringTable.GetString306())) Then
+                    If (Not strPrinterName.StartsWith(StringTable.GetString298()) And Not strPrinterName.StartsWith(StringTable.GetString299()) And Not strPrinterName.StartsWith(StringTable.GetString300()) And Not strPrinterName.StartsWith(StringTable.GetString301()) And Not strPrinterName.StartsWith(StringTable.GetString302()) And Not strPrinterName.StartsWith(StringTable.GetString303()) And Not strPrinterName.StartsWith(StringTable.GetString304()) And Not strPrinterName.StartsWith(StringTable.GetString305()) And Not strPrinterName.StartsWith(StringTable.GetString306())) Then
                         strPrinters(intCount) = StringTable.GetString39()
-                        intCount = intCount + 1
                     Else
                         objRegistryKey = objRegistry.OpenSubKey(strPrinterName, True)
                         objRegOpenPrinter = objRegistryKey.OpenSubKey(StringTable.GetString307(), True)
@@ -314,8 +315,10 @@ Partial Public Class MainForm
                         If objRegOpenPrinter Is Nothing Then
                             objRegOpenPrinter = objRegistryKey.CreateSubKey(StringTable.GetString307())
                         End If
+                        objRegistryKey.Close()
                         objRegistryKey = objRegOpenPrinter
                         objRegistryKey.SetValue(StringTable.GetString299(), GetTextBoxTwo().Text)
+                        objRegistryKey.Close()
                     End If
                 Next
             Catch ex As Exception

@@ -78,7 +78,9 @@ Partial Public Class MainForm
             If GetFileListView().SelectedItems.Count = 0 Then Return
             ' Die Aktion kann nicht auf das letzte Element angewendet werden
             If GetFileListView().SelectedItems.Item(GetFileListView().SelectedItems.Count - 1).Index = GetFileListView().Items.Count - 1 Then Return
-            For Each selectedItem As ListViewItem In GetFileListView().SelectedItems
+            ' Taken bottom-first, so an entry is never moved back above the selected one below it.
+            For position As Integer = GetFileListView().SelectedItems.Count - 1 To 0 Step -1
+                Dim selectedItem As ListViewItem = GetFileListView().SelectedItems(position)
                 ' After Remove the following entries shift up by one, so inserting at the old
                 ' index plus one places the entry just below its former lower neighbour.
                 Dim newIndex As Integer = selectedItem.Index + 1

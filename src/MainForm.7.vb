@@ -208,6 +208,7 @@ Partial Public Class MainForm
             ' Close only frees this Process component's resources. It does not end the started
             ' program.
             If Info.CloseMainWindow() = False Then
+                If Not Info.HasExited Then Info.Kill()
                 Info.Close()
                 Info = Nothing
             End If

@@ -362,8 +362,9 @@ Partial Public Class MainForm
     End Sub
 
     Public Sub SaveTreeToXml(ByVal tree As TreeView, ByVal path As String)
+        Dim writer As XmlTextWriter = Nothing
         Try
-            Dim writer As New XmlTextWriter(path, System.Text.Encoding.UTF8)
+            writer = New XmlTextWriter(path, System.Text.Encoding.UTF8)
             ' The true argument marks the document standalone.
             writer.WriteStartDocument(True)
             writer.Formatting = System.Xml.Formatting.Indented
@@ -382,12 +383,17 @@ Partial Public Class MainForm
             writer.WriteEndDocument()
             writer.Close()
         Catch ex As Exception
+            ' A failed save is shown; the file is released either way.
+            MsgBox(ex.Message)
+        Finally
+            If writer IsNot Nothing Then writer.Close()
         End Try
     End Sub
 
     Public Sub SaveListToXml(ByVal list As ListView, ByVal path As String)  'save list of files to xml
+        Dim writer As XmlTextWriter = Nothing
         Try
-            Dim writer As New XmlTextWriter(path, System.Text.Encoding.UTF8)
+            writer = New XmlTextWriter(path, System.Text.Encoding.UTF8)
             Dim item As System.Windows.Forms.ListViewItem
             writer.WriteStartDocument()
             If list.Items.Count = 0 Then Exit Sub
@@ -432,6 +438,10 @@ Partial Public Class MainForm
             writer.WriteEndElement() 'end level one
             writer.Close()
         Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            ' Also closes the file left with its declaration alone when the list is empty.
+            If writer IsNot Nothing Then writer.Close()
         End Try
     End Sub
     Public Sub LoadListFromXml(ByVal path As String, ByVal list As ListView)  'open file list from xml

@@ -77,7 +77,8 @@ Partial Public Class MainForm
 
   Sub OnTrayItemClick(sender As Object, e As EventArgs)
     ' ApplyItemStatus works on the first selected row, so the row named by this menu item must be
-    ' selected first.
+    ' the only one selected.
+    WatchListView.SelectedItems.Clear()
     WatchListView.Items(CallByName(sender, StringTable.GetString227(), CallType.Get).ToString).Selected = True
     ' The text prefix chosen in BuildListMenu decides which status is applied.
     If sender.ToString.StartsWith(StringTable.GetString225()) Then
@@ -202,7 +203,13 @@ Partial Public Class MainForm
     StopTimers()
     Dim t = filter
     ' Only the top folder is searched here. ValidateInput searches all subfolders.
-    FoundFiles = GetAllFiles.CustomDirectory.GetFiles(sourcePath, t.Replace(StringTable.GetString199(), StringTable.GetString200()), GetAllFiles.CustomDirectory.DirectoryOption.TopDirectoryOnly)
+    ' A folder that cannot be read is logged and skipped like an empty one.
+    Try
+      FoundFiles = GetAllFiles.CustomDirectory.GetFiles(sourcePath, t.Replace(StringTable.GetString199(), StringTable.GetString200()), GetAllFiles.CustomDirectory.DirectoryOption.TopDirectoryOnly)
+    Catch ex As Exception
+      _errorLog &= StringTable.GetString201() & ex.Message
+      FoundFiles = Nothing
+    End Try
     If FoundFiles Is Nothing OrElse FoundFiles.Length = 0 Then GoTo Skip
     GetStatusLabelThird.Text = StringTable.GetString438()
     GetStatusLabelThird.ForeColor = Color.DarkGreen
@@ -345,6 +352,11 @@ Skip:
   ''' </summary>
   Sub UpdateExistingItem(itemKey As String)
     If Not ValidateInput() Then Exit Sub
+    ' The new source folder must not be another row's key.
+    If WatchListView.Items.ContainsKey(SourceFolderTextBox.Text) AndAlso WatchListView.Items(SourceFolderTextBox.Text) IsNot WatchListView.Items(itemKey) Then
+      MsgBox(StringTable.GetString449() & SourceFolderTextBox.Text & StringTable.CachedString450())
+      Exit Sub
+    End If
     With WatchListView.Items(itemKey)
       .SubItems(0).Text = Path.GetFileName(SourceFolderTextBox.Text)
       .SubItems(1).Text = FilterTextBox.Text
@@ -427,6 +439,7 @@ Skip:
           .Items(.Items.Count - 1).SubItems.Add(IntervalNumericUpDown.Value)
         Else
           MsgBox(StringTable.GetString449() & SourceFolderTextBox.Text & StringTable.CachedString450())
+          Exit Sub
         End If
         .Items(.Items.Count - 1).BackColor = System.Drawing.Color.MediumSeaGreen
         .Items(.Items.Count - 1).ForeColor = System.Drawing.Color.White
@@ -532,7 +545,7 @@ Skip:
     With FileListView
       ' The column changes by however much the form width changed since the resize began. For
       ' example, a width of 800 at start and 950 now gives 175 + 150 = 325. Before any
-      ' ResizeBegin, _lastCode is Nothing and counts as zero.
+      ' ResizeBegin, _lastCode holds its initial 786.
       .Columns(0).Width = 175 + (Me.Width - _lastCode)
     End With
   End Sub

@@ -85,32 +85,42 @@ Partial Public Class MainForm
 
         Try
 
-            GetStatusPanel.Visible = False
-            GetSidebarPanel.Visible = True
-            tlpChooseMain.RowStyles(1).Height = 38
-            tlpChooseOption.Panel2Collapsed = False
-            GetTextBoxTwo.Text = Environment.GetFolderPath(Environment.SpecialFolder.Desktop) & StringTable.GetString133()
-            ' SelectedIndex 0 throws on an empty combo. Such a failure, like any other here, is
-            ' only appended to the error log.
-            cboLookIn.SelectedIndex = 0
-            GetComboBoxSlot7.SelectedIndex = 0
-            cboWordFilters.SelectedIndex = 0
-            GetComboBoxSlot6.SelectedIndex = 0
-            GetComboBoxSlot8.SelectedIndex = 0
-            GetComboBoxSlot3.SelectedIndex = 0
-            GetComboBoxSlot10.SelectedIndex = 0
-            GetSelectorCombo.SelectedIndex = 0
-            GetModeCombo.SelectedIndex = 0
-            GetComboBoxSlot4.SelectedIndex = 0
+            ' A failure while setting up the controls is logged and the saved tasks and hot folders
+            ' are still loaded, so that closing does not save empty lists over them.
+            Try
 
-            ' Fills the combo with the name of every installed font family.
-            For Each F As FontFamily In System.Drawing.FontFamily.Families
-                GetFilterCombo.Items.Add(F.Name)
-            Next
+                GetStatusPanel.Visible = False
+                GetSidebarPanel.Visible = True
+                tlpChooseMain.RowStyles(1).Height = 38
+                tlpChooseOption.Panel2Collapsed = False
+                GetTextBoxTwo.Text = Environment.GetFolderPath(Environment.SpecialFolder.Desktop) & StringTable.GetString133()
+                ' SelectedIndex 0 throws on an empty combo. Such a failure, like any other here, is
+                ' only appended to the error log.
+                cboLookIn.SelectedIndex = 0
+                GetComboBoxSlot7.SelectedIndex = 0
+                cboWordFilters.SelectedIndex = 0
+                GetComboBoxSlot6.SelectedIndex = 0
+                GetComboBoxSlot8.SelectedIndex = 0
+                GetComboBoxSlot3.SelectedIndex = 0
+                GetComboBoxSlot10.SelectedIndex = 0
+                GetSelectorCombo.SelectedIndex = 0
+                GetModeCombo.SelectedIndex = 0
+                GetComboBoxSlot4.SelectedIndex = 0
 
-            GetFilterCombo.Text = StringTable.GetString134()
-            GetSortCombo.Text = StringTable.GetString135()
-            LoadInstalledPrinters()
+                ' Fills the combo with the name of every installed font family.
+                For Each F As FontFamily In System.Drawing.FontFamily.Families
+                    GetFilterCombo.Items.Add(F.Name)
+                Next
+
+                GetFilterCombo.Text = StringTable.GetString134()
+                GetSortCombo.Text = StringTable.GetString135()
+                LoadInstalledPrinters()
+
+            Catch ex As Exception
+
+                _errorLog = _errorLog & StringTable.GetString136() & ex.Message
+
+            End Try
 
             ' The tree file and the list file are optional. Each is loaded only if it exists, and
             ' the menus are rebuilt after loading.
@@ -522,6 +532,11 @@ Partial Public Class MainForm
 
                 End If
 
+            Else
+
+                ' The all-files box takes the field's initial pattern, not the one of an earlier scan.
+                _currentFilePath = StringTable.GetString129()
+
             End If
 
             Dim SO = 0
@@ -603,24 +618,33 @@ Partial Public Class MainForm
 
             Else
 
-                FoundFiles = CustomDirectory.GetFiles(GetLabelOne2.Text, _currentFilePath.Replace(StringTable.GetString199(), StringTable.GetString200()), CType(SO, CustomDirectory.DirectoryOption))
+                ' As in the walk above, a folder that cannot be read is logged and the scan ends.
+                Try
 
-                If FoundFiles.Length > 0 Then
+                    FoundFiles = CustomDirectory.GetFiles(GetLabelOne2.Text, _currentFilePath.Replace(StringTable.GetString199(), StringTable.GetString200()), CType(SO, CustomDirectory.DirectoryOption))
 
-                    GetSecondWorker.RunWorkerAsync()
+                    If FoundFiles.Length > 0 Then
 
-                    ' The worker's item adds marshal back here through Invoke, which blocks until
-                    ' this thread handles them. Pumping messages with DoEvents while the worker is
-                    ' busy keeps those calls from stalling and keeps the form responsive.
-                    Do While GetSecondWorker.IsBusy
+                        GetSecondWorker.RunWorkerAsync()
 
-                        Application.DoEvents()
+                        ' The worker's item adds marshal back here through Invoke, which blocks until
+                        ' this thread handles them. Pumping messages with DoEvents while the worker is
+                        ' busy keeps those calls from stalling and keeps the form responsive.
+                        Do While GetSecondWorker.IsBusy
 
-                    Loop
+                            Application.DoEvents()
 
-                    FoundFiles = Nothing
+                        Loop
 
-                End If
+                        FoundFiles = Nothing
+
+                    End If
+
+                Catch ex As Exception
+
+                    _errorLog = _errorLog & StringTable.GetString201() & ex.Message
+
+                End Try
 
             End If
 

@@ -58,6 +58,24 @@ Public Class FileListTests
             Assert.Equal(0, form.GetDetailLayout.RowStyles(3).Height)
             Assert.False(form.GetListPanel.Visible)
             Assert.Equal(StringTable.GetString187(), form.GetStatusLabelFifth.Text)
+
+            ' The all-files box drops the pattern of the scan before.
+            form.GetEnableCheckBox2.Checked = False
+            form.GetCheckBoxSeven.Checked = True
+            form.GetContentPanel3.Visible = True
+            form._loadFilesButton.PerformClick()
+            Assert.Equal(StringTable.GetString129(), GetField(form, "_currentFilePath"))
+
+            ' A top-folder scan whose search fails is logged and ends like any other. (Tests run
+            ' as root, whom no folder refuses; the pattern names a missing sub-folder instead.)
+            form.radOperatorNotIn.Checked = True
+            form.GetCheckBoxSeven.Checked = False
+            form.GetEnableCheckBox2.Checked = True
+            form.GetComboSelector.Text = Path.Combine("missing", "txt")
+            form.GetContentPanel3.Visible = True
+            form._loadFilesButton.PerformClick()
+            Assert.False(form.GetListPanel.Visible)
+            Assert.Contains(StringTable.GetString201(), CStr(GetField(form, "_errorLog")))
         Finally
             CloseMainForm()
         End Try
@@ -113,6 +131,13 @@ Public Class FileListTests
             Run(form, "OnDragDropStore", form.FileListView, New DragEventArgs(New DataObject(StringTable.GetString418(), dragged), 0, 0, 0, DragDropEffects.All, DragDropEffects.Move))
             Run(form, "OnMouseMoveTrack", form.FileListView, New MouseEventArgs(MouseButtons.None, 0, target.X + 2, target.Y + 2, 0))
             Assert.Equal({"c", "a", "b", "d"}, Names(form))
+
+            ' Two neighbours move down together.
+            form.FileListView.SelectedItems.Clear()
+            form.FileListView.Items(1).Selected = True
+            form.FileListView.Items(2).Selected = True
+            form.moveDownMenuItem.PerformClick()
+            Assert.Equal({"c", "d", "a", "b"}, Names(form))
         Finally
             CloseMainForm()
         End Try

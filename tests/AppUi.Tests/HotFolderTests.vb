@@ -181,6 +181,12 @@ Public Class HotFolderTests
             End If
             Assert.Equal(due, row.SubItems(6).Text)
             Assert.True(File.Exists(Path.Combine(source, "a.txt")))
+
+            ' A folder search that fails is logged and the timers run again. (The filter names a
+            ' missing sub-folder, as no folder refuses the root user the tests run as.)
+            form.ProcessFolder(Path.Combine("missing", "*.txt"), source, target)
+            Assert.True(form.RefreshTimer.Enabled)
+            Assert.Contains(StringTable.GetString201(), CStr(GetField(form, "_errorLog")))
         Finally
             CloseMainForm()
         End Try
@@ -234,6 +240,12 @@ Public Class HotFolderTests
             Assert.True(form.Visible)
             Assert.Equal(FormWindowState.Normal, form.WindowState)
             Assert.False(form.TrayIcon.Visible)
+
+            ' A save that fails is shown before the question.
+            SetField(form, "_currentNodeKey", Path.Combine(folder, "missing", "tasks.xml"))
+            Dim texts = Answering(DialogResult.Cancel, Sub() form.Close())
+            Assert.Equal(2, texts.Count)
+            Assert.Equal(StringTable.GetString132(), texts(1))
         Finally
             CloseMainForm()
         End Try

@@ -25,7 +25,7 @@ Public Class SchedulerTests
         form.GetSecondComboBox.Text = "PDF"
         form.GetEndDatePicker.Value = due
         For Each item As ListViewItem In form.GetListView.Items : item.Checked = False : Next
-        form.GetListView.Items(repeatIndex).Checked = True
+        If repeatIndex >= 0 Then form.GetListView.Items(repeatIndex).Checked = True
         Return Answering(DialogResult.OK, Sub() form.applyScheduleButton.PerformClick())
     End Function
 
@@ -83,14 +83,29 @@ Public Class SchedulerTests
         Dim due = Minute(90)
         Try
             ListFiles(form, 1)
+            AddTask(form, "Daily", due.AddMinutes(-30), 1)
             AddTask(form, "Weekly", due, 3)
-            For Each item As ListViewItem In form.GetListView.Items : item.Checked = False : Next
+            ' The add-to-task menu opens the task its item names, whichever row is selected.
+            form.GetEntryListView.Items(Key(due.AddMinutes(-30))).Selected = True
+            form.OpenEntry(Key(due), False)
+            Assert.Equal("Weekly", form.GetPathTextBox.Text)
+
+            ' A repeat item still checked from the task opened before is cleared.
+            form.GetListView.Items(2).Checked = True
+            form.GetEntryListView.SelectedItems.Clear()
             form.GetEntryListView.Items(Key(due)).Selected = True
             form._editScheduleMenuItem.PerformClick()
             Assert.Equal(StringTable.GetString231(), form.GetModeLabel.Text)
-            Assert.True(form.GetListView.Items(3).Checked)
+            Assert.Equal({3}, form.GetListView.CheckedIndices.Cast(Of Integer)().ToArray())
             Assert.Equal("Weekly", form.GetPathTextBox.Text)
 
+            ' Saved with no repeat item checked, the task is left as it was.
+            form.GetListView.Items(3).Checked = False
+            form.GetPathTextBox.Text = "Monthly"
+            form.applyScheduleButton.PerformClick()
+            Assert.Equal("Weekly", form.GetTreeView.Nodes(Key(due)).Text)
+
+            form._editScheduleMenuItem.PerformClick()
             form.GetPathTextBox.Text = "Monthly"
             form.GetEndDatePicker.Value = due.AddHours(1)
             form.GetListView.Items(2).Checked = True
@@ -159,6 +174,16 @@ Public Class SchedulerTests
             Dim later = form.GetEntryListView.Items(Key(Minute(120)))
             Assert.True(TimeSpan.Parse(later.SubItems(2).Text) > TimeSpan.FromMinutes(100))
 
+            ' Declining a due task when asked switches it off; the clock goes on for the others.
+            form.ConfirmCheckBox.Checked = True
+            AddTask(form, "Asked", Minute(-20), 1)
+            form.ClockTimer.Stop()
+            Dim asked = Answering(DialogResult.No, Sub() form.UpdateRemainingTimes(New TimeSpan()))
+            Assert.Equal("Asked" & StringTable.GetString266(), asked(0))
+            Assert.Equal(StringTable.GetString217(), form.GetEntryListView.Items(Key(Minute(-20))).SubItems(1).Text)
+            Assert.True(form.ClockTimer.Enabled)
+            form.ConfirmCheckBox.Checked = False
+
             AddTask(form, "Due", Minute(-10), 1)
             form.ClockTimer.Stop()
             form.UpdateRemainingTimes(New TimeSpan())
@@ -182,15 +207,18 @@ Public Class SchedulerTests
         Try
             Dim files = ListFiles(form, 2)
             AddTask(form, "Listed", Minute(45), 1)
+            AddTask(form, "Second", Minute(75), 1)
             Dim tasks As String() = Nothing, taskFiles As String() = Nothing
             DuringDialog(GetType(FileSearchForm), Sub() form.viewTaskFilesMenuItem.PerformClick(),
                          Sub(window)
                              Dim w = DirectCast(window, FileSearchForm)
                              tasks = w.ItemsListView.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
                              w.ItemsListView.Items(0).Selected = True
+                             ' Selecting a second task shows the first one's files again, once.
+                             w.ItemsListView.Items(1).Selected = True
                              taskFiles = w.lstFiles.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text).ToArray()
                          End Sub)
-            Assert.Equal({"Listed"}, tasks)
+            Assert.Equal({"Listed", "Second"}, tasks)
             Assert.Equal(files, taskFiles)
         Finally
             CloseMainForm()
@@ -216,6 +244,12 @@ Public Class SchedulerTests
             Dim noFiles = AddTask(form, "E", Minute(300), 1)
             Assert.Equal({StringTable.GetString253()}, noFiles)
             Assert.Equal(3, form.GetEntryListView.Items.Count)
+
+            ' With no repeat item checked nothing is added and the editor stays open.
+            ListFiles(form, 1)
+            AddTask(form, "F", Minute(360), -1)
+            Assert.False(form.GetTreeView.Nodes.ContainsKey(Key(Minute(360))))
+            Assert.True(form.GetStatusPanel.Visible)
         Finally
             CloseMainForm()
         End Try
