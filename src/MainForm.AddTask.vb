@@ -94,7 +94,7 @@ Partial Public Class MainForm
             Return False
         Finally
             GetMainSplitContainer().Panel2Collapsed = False
-            SaveTreeToXml(GetTreeView(), _currentNodeKey)
+            SaveTreeToXml(GetTreeView(), _tasksFilePath)
             RebuildFilterMenus()
             RebuildMenus()
         End Try

@@ -611,18 +611,6 @@ Partial Class MainForm
         End Get
     End Property
 
-    Friend ReadOnly Property lvSelectedPrinters As ListView
-        Get
-            Return WatchListView
-        End Get
-    End Property
-
-    Friend ReadOnly Property GetRecentListView As ListView
-        Get
-            Return WatchListView
-        End Get
-    End Property
-
     Friend ReadOnly Property PrinterNameField As ComboBox
         Get
             Return PrinterSelector

@@ -450,10 +450,10 @@ Skip:
       ListPanel.BringToFront()
       MainTableLayout.RowStyles(1).Height = 38
       MainSplitContainer.Panel1Collapsed = False
-      SaveListToXml(WatchListView, _currentFolderPath)
+      SaveListToXml(WatchListView, _hotFoldersFilePath)
       RefreshTimer.Enabled = True
       RefreshTimer.Start()
-      SaveSettings()
+      RebuildHotFolderMenus()
     Catch ex As Exception
       MsgBox(ex.Message)
     End Try
@@ -528,7 +528,7 @@ Skip:
   End Sub
   Private Sub OnDeleteItemClick(sender As Object, e As EventArgs)
     WatchListView.Items.RemoveByKey(WatchListView.Items(WatchListView.SelectedIndices(0)).Name)
-    SaveSettings()
+    RebuildHotFolderMenus()
   End Sub
 
   Private Sub OnShowPanelClick(sender As Object, e As EventArgs)
@@ -618,7 +618,7 @@ Skip:
       TreeListView.Items.RemoveByKey(TreeListView.SelectedItems(0).Name)
       RebuildFilterMenus()
       RebuildMenus()
-      SaveTreeToXml(GetTreeView, _currentNodeKey)
+      SaveTreeToXml(GetTreeView, _tasksFilePath)
     End If
   End Sub
   Private Sub OnTreeNodeClick(sender As Object, e As TreeNodeMouseClickEventArgs)

@@ -589,19 +589,19 @@ Partial Public Class MainForm
         Next
     End Sub
 
-    Public Sub PopulateRecentMenu(ByVal menuItem As ToolStripMenuItem)
+    Public Sub BuildHotFolderRemoveMenu(ByVal menuItem As ToolStripMenuItem)
         With menuItem
-            ' With no recent items the menu is disabled but its old entries are kept.
-            If GetRecentListView().Items.Count > 0 Then
+            ' With no hot folders the menu is disabled but its old entries are kept.
+            If WatchListView.Items.Count > 0 Then
                 'add menu items
                 .DropDownItems.Clear()
                 .DropDownItems.Add(StringTable.GetString431())
                 AddHandler .DropDownItems(0).Click, AddressOf ClearListConfirmed 'Clear 'Listing' list
                 .DropDownItems.Add(StringTable.GetString221())
-                For Each item As ListViewItem In GetRecentListView().Items
+                For Each item As ListViewItem In WatchListView.Items
                     .DropDownItems.Add(item.Text)
                     .DropDownItems(.DropDownItems.Count - 1).ToolTipText = item.Name 'Add file path
-                    AddHandler .DropDownItems(.DropDownItems.Count - 1).Click, AddressOf OnMenuItemClick 'remove
+                    AddHandler .DropDownItems(.DropDownItems.Count - 1).Click, AddressOf OnHotFolderRemoveMenuClick 'remove
                 Next
                 .Enabled = True
             Else
@@ -613,19 +613,19 @@ Partial Public Class MainForm
         Dim myResult As MsgBoxResult
         myResult = MsgBox(StringTable.GetString432(), MsgBoxStyle.YesNo)
         If myResult = vbYes Then
-            With GetRecentListView()
+            With WatchListView
                 .Items.Clear()
             End With
         Else : Exit Sub
         End If
-        ' Settings are saved only when the user confirms.
-        SaveSettings()
+        ' The menus are rebuilt only when the user confirms.
+        RebuildHotFolderMenus()
 
     End Sub
-    Public Sub OnMenuItemClick(ByVal sender As Object, ByVal e As EventArgs)
-        ' The key read from the sender must match a recent item's Name. RemoveItemConfirmed
+    Public Sub OnHotFolderRemoveMenuClick(ByVal sender As Object, ByVal e As EventArgs)
+        ' The key read from the sender must match a hot folder's row key. RemoveItemConfirmed
         ' deletes the selected item, so the selection made here decides which one goes.
-        GetRecentListView().Items.Item(CallByName(sender, StringTable.GetString227(), CallType.Get).ToString()).Selected = True
+        WatchListView.Items.Item(CallByName(sender, StringTable.GetString227(), CallType.Get).ToString()).Selected = True
         RemoveItemConfirmed(sender.ToString)
     End Sub
 
@@ -633,12 +633,12 @@ Partial Public Class MainForm
         Dim myResult As MsgBoxResult
         myResult = MsgBox(StringTable.GetString238() & itemText & StringTable.GetString239(), MsgBoxStyle.YesNo)
         If myResult = vbYes Then
-            With GetRecentListView()
+            With WatchListView
                 ' Only the first selected item is removed.
                 .Items.RemoveByKey(.Items.Item(.SelectedIndices.Item(0)).Name)
             End With
         Else : Exit Sub
         End If
-        SaveSettings()
+        RebuildHotFolderMenus()
     End Sub
 End Class

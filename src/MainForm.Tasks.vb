@@ -320,7 +320,7 @@ Partial Public Class MainForm
                 RebuildFilterMenus()
                 RebuildMenus()
                 ' Persisted only after a confirmed removal.
-                SaveTreeToXml(GetTreeView(), _currentNodeKey)
+                SaveTreeToXml(GetTreeView(), _tasksFilePath)
             End If
         Catch ex As Exception
             _errorLog = _errorLog & StringTable.GetString240() & ex.Message
@@ -382,7 +382,7 @@ Partial Public Class MainForm
                     _errorLog = _errorLog & StringTable.GetString245() & ex.Message
                 Finally
                     GetEditorSplit().Panel2Collapsed = False
-                    SaveTreeToXml(GetTreeView(), _currentNodeKey)
+                    SaveTreeToXml(GetTreeView(), _tasksFilePath)
                     RebuildFilterMenus()
                     RebuildMenus()
                 End Try

@@ -16,11 +16,11 @@ Partial Public Class MainForm
     ''' <summary>
     ''' Path of the saved tree file, read on load and written on close.
     ''' </summary>
-    Private _currentNodeKey As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & StringTable.GetString130()
+    Private _tasksFilePath As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & StringTable.GetString130()
     ''' <summary>
     ''' Path of the saved list file, read on load and written on close.
     ''' </summary>
-    Private _currentFolderPath As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & StringTable.GetString131()
+    Private _hotFoldersFilePath As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & StringTable.GetString131()
     Private _hasSelection As Boolean = False
     Private _printDocument As PrintDocument = New PrintDocument()
     Private _hasFormatMatch As Boolean = False
@@ -54,8 +54,8 @@ Partial Public Class MainForm
         On Error Resume Next
         ' The tree and list are saved before the prompt, so they are stored even when the close is
         ' cancelled or the window goes to the tray.
-        SaveTreeToXml(GetTreeView, _currentNodeKey)
-        SaveListToXml(lvSelectedPrinters, _currentFolderPath)
+        SaveTreeToXml(GetTreeView, _tasksFilePath)
+        SaveListToXml(WatchListView, _hotFoldersFilePath)
 
         Dim reply = MsgBox(StringTable.GetString132(), MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Critical)
 
@@ -124,18 +124,18 @@ Partial Public Class MainForm
 
             ' The tree file and the list file are optional. Each is loaded only if it exists, and
             ' the menus are rebuilt after loading.
-            If File.Exists(_currentNodeKey) Then
+            If File.Exists(_tasksFilePath) Then
 
-                Call LoadTreeFromXml(_currentNodeKey, GetTreeView)
+                Call LoadTreeFromXml(_tasksFilePath, GetTreeView)
                 Call RebuildFilterMenus()
                 Call RebuildMenus()
 
             End If
 
-            If File.Exists(_currentFolderPath) Then
+            If File.Exists(_hotFoldersFilePath) Then
 
-                Call LoadListFromXml(_currentFolderPath, lvSelectedPrinters)
-                Call SaveSettings()
+                Call LoadListFromXml(_hotFoldersFilePath, WatchListView)
+                Call RebuildHotFolderMenus()
 
             End If
 
@@ -150,10 +150,10 @@ Partial Public Class MainForm
 
     End Sub
 
-    Public Sub SaveSettings()
+    Public Sub RebuildHotFolderMenus()
 
-        PopulateRecentMenu(OptionsMenuItem)
-        PopulateRecentMenu(SaveMenuItem)
+        BuildHotFolderRemoveMenu(OptionsMenuItem)
+        BuildHotFolderRemoveMenu(SaveMenuItem)
         BuildListMenu(ToolsMenuItem)
         BuildListMenu(PrintMenuItem)
         BuildListMenu(ListMenuItem)

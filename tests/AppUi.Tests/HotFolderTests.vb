@@ -242,7 +242,7 @@ Public Class HotFolderTests
             Assert.False(form.TrayIcon.Visible)
 
             ' A save that fails is shown before the question.
-            SetField(form, "_currentNodeKey", Path.Combine(folder, "missing", "tasks.xml"))
+            SetField(form, "_tasksFilePath", Path.Combine(folder, "missing", "tasks.xml"))
             Dim texts = Answering(DialogResult.Cancel, Sub() form.Close())
             Assert.Equal(2, texts.Count)
             Assert.Equal(StringTable.GetString132(), texts(1))

@@ -18,8 +18,8 @@ Public Module Support
     Public Function OpenMainForm(Optional folder As String = Nothing) As MainForm
         If folder Is Nothing Then folder = NewFolder()
         Dim form As MainForm = App.Ui.My.MyProject.Forms.MainForm
-        SetField(form, "_currentNodeKey", Path.Combine(folder, "tasks.xml"))
-        SetField(form, "_currentFolderPath", Path.Combine(folder, "hotfolders.xml"))
+        SetField(form, "_tasksFilePath", Path.Combine(folder, "tasks.xml"))
+        SetField(form, "_hotFoldersFilePath", Path.Combine(folder, "hotfolders.xml"))
         form.Show()
         Application.DoEvents()
         Return form
