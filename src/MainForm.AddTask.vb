@@ -3,7 +3,7 @@ Imports App.Data
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Function TryAddPage() As Boolean
+    Function TryAddTask() As Boolean
         Dim jobName As String = GetPathTextBox().Text.Replace(StringTable.GetString241(), StringTable.GetString39())
         ' Reset on every call. It is set only when a job is refused as a duplicate or as still
         ' running, not when the file list is empty.

@@ -235,7 +235,7 @@ Skip:
   End Sub
 
   'Core functions of program
-  Private Sub OnSelectFolderClick2(sender As Object, e As EventArgs)
+  Private Sub OnHotFolderPaneCheckedChanged(sender As Object, e As EventArgs)
     UpdatePanelLayout()
   End Sub
   Private Sub OnEmptyHandlerClick(sender As Object, e As EventArgs)
@@ -338,7 +338,7 @@ Skip:
   End Sub
 
   'User clicks the save printer settings.
-  Private Sub OnSaveClick2(sender As Object, e As EventArgs)
+  Private Sub OnSaveHotFolderClick(sender As Object, e As EventArgs)
     ' The mode comes from the button text set by ShowMainView or ShowEditView.
     If SaveButton.Text = StringTable.GetString212() Then
       AddNewItem()
@@ -500,7 +500,7 @@ Skip:
   End Sub
 
   'Show Context menu
-  Private Sub OnListMouseDown2(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+  Private Sub OnHotFolderListMouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs)
     If e.Button = Windows.Forms.MouseButtons.Right And WatchListView.SelectedItems.Count > 0 Then
       Dim clickedItem As ListViewItem = WatchListView.GetItemAt(e.X, e.Y)
       If clickedItem Is Nothing Then Exit Sub
@@ -545,14 +545,14 @@ Skip:
     With FileListView
       ' The column changes by however much the form width changed since the resize began. For
       ' example, a width of 800 at start and 950 now gives 175 + 150 = 325. Before any
-      ' ResizeBegin, _lastCode holds its initial 786.
-      .Columns(0).Width = 175 + (Me.Width - _lastCode)
+      ' ResizeBegin, _lastFormWidth holds its initial 786.
+      .Columns(0).Width = 175 + (Me.Width - _lastFormWidth)
     End With
   End Sub
 
   'Save old form width
   Private Sub OnRecordFormWidth(sender As Object, e As EventArgs) Handles Me.ResizeBegin
-    _lastCode = Me.Width
+    _lastFormWidth = Me.Width
   End Sub
 
   'Actvates the Add Screen.

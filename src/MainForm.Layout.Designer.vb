@@ -2040,16 +2040,16 @@ Partial Class MainForm
         AddHandler Me.RefreshTimer.Tick, AddressOf Me.OnCheckTimesClick
         AddHandler Me._openInterfaceMenuItem.Click, AddressOf Me.OnOpenInterfaceClick
         AddHandler Me._shutdownMenuItem.Click, AddressOf Me.OnExitClick
-        AddHandler Me.addFilesMenuItem.Click, AddressOf Me.HandleClearStatus
-        AddHandler Me.addFolderMenuItem.Click, AddressOf Me.HandleResetAllStatus
+        AddHandler Me.addFilesMenuItem.Click, AddressOf Me.OnAddFilesMenuClick
+        AddHandler Me.addFolderMenuItem.Click, AddressOf Me.OnAddFolderMenuClick
         AddHandler Me.delSelMenuItem.Click, AddressOf Me.HandleRemoveMenuClick
         AddHandler Me.delAllMenuItem.Click, AddressOf Me.HandleClearAllMenuClick
         AddHandler Me.exitMenuItem.Click, AddressOf Me.OnExitClick
         AddHandler Me.toolStripMenuItem2.Click, AddressOf Me.OnPlaceholderClick
         AddHandler Me.schedulerMenuItem.CheckedChanged, AddressOf Me.OnPanelChecksChanged
-        AddHandler Me.dirWatcherMenuItem.CheckedChanged, AddressOf Me.OnSelectFolderClick2
+        AddHandler Me.dirWatcherMenuItem.CheckedChanged, AddressOf Me.OnHotFolderPaneCheckedChanged
         AddHandler Me.viewShowHidePrintOptionMenuItem.Click, AddressOf Me.OnShowFirstRowClick
-        AddHandler Me.printerAreaMenuItem.Click, AddressOf Me.OnToggleRow3Click
+        AddHandler Me.printerAreaMenuItem.Click, AddressOf Me.OnPrinterAreaMenuClick
         AddHandler Me.errorLogMenuItem.Click, AddressOf Me.ShowProgressPanel
         AddHandler Me.showFileAreaMenuItem.Click, AddressOf Me.ShowLeftPanel
         AddHandler Me.showSideBarMenuItem.Click, AddressOf Me.ShowRightPanel
@@ -2060,8 +2060,8 @@ Partial Class MainForm
         AddHandler Me._viewLogMenuItem.Click, AddressOf Me.OnShowPanelClick
         AddHandler Me.helpTopMenuItem.Click, AddressOf Me.OnEmptyHandlerClick
         AddHandler Me.helpUrlMenuItem.Click, AddressOf Me.OnOpenWebsiteClick
-        AddHandler Me.addFilesButton.Click, AddressOf Me.HandleClearClick
-        AddHandler Me.addFolderButton.Click, AddressOf Me.HandleClearAllStatus
+        AddHandler Me.addFilesButton.Click, AddressOf Me.OnAddFilesButtonClick
+        AddHandler Me.addFolderButton.Click, AddressOf Me.OnAddFolderButtonClick
         AddHandler Me.deleteSelectedButton.Click, AddressOf Me.HandleRemoveClick
         AddHandler Me.emptyListButton.Click, AddressOf Me.HandleClearAllClick
         AddHandler Me.viewTasksButton.Click, AddressOf Me.OnManageListClick
@@ -2076,8 +2076,8 @@ Partial Class MainForm
         AddHandler Me.fileListView.DragDrop, AddressOf Me.OnDragDropStore
         AddHandler Me.fileListView.MouseMove, AddressOf Me.OnMouseMoveTrack
         AddHandler Me.stopButton.Click, AddressOf Me.OnTextEdited
-        AddHandler Me.printOptionMenuItem.Click, AddressOf Me.OnShowRow2Click
-        AddHandler Me.addFilesContextMenuItem.Click, AddressOf Me.HandleResetStatus
+        AddHandler Me.printOptionMenuItem.Click, AddressOf Me.OnPrintOptionMenuClick
+        AddHandler Me.addFilesContextMenuItem.Click, AddressOf Me.OnAddFilesContextClick
         AddHandler Me.deleteSelectedMenuItem.Click, AddressOf Me.HandleRemoveKeyClick
         AddHandler Me.selectAllMenuItem.Click, AddressOf Me.OnAddClick
         AddHandler Me.moveUpMenuItem.Click, AddressOf Me.MoveSelectedItemsUp
@@ -2126,11 +2126,11 @@ Partial Class MainForm
         AddHandler Me.NavigationTreeView.DragDrop, AddressOf Me.OnDragDropAppend
         AddHandler Me.NavigationTreeView.AfterCheck, AddressOf Me.CheckChildNodes
         AddHandler Me.applyScheduleButton.Click, AddressOf Me.OnSaveClick
-        AddHandler Me.cancelScheduleButton.Click, AddressOf Me.ResetTreeView
+        AddHandler Me.cancelScheduleButton.Click, AddressOf Me.OnCancelTaskClick
         AddHandler Me._newHotFolderButton.Click, AddressOf Me.OnBackToMainClick
         AddHandler Me._viewLogButton.Click, AddressOf Me.OnShowPanelClick
-        AddHandler Me.toggleSchedulerButton.Click, AddressOf Me.OnTogglePanel1Click
-        AddHandler Me.WatchListView.MouseDown, AddressOf Me.OnListMouseDown2
+        AddHandler Me.toggleSchedulerButton.Click, AddressOf Me.OnToggleSchedulerPaneClick
+        AddHandler Me.WatchListView.MouseDown, AddressOf Me.OnHotFolderListMouseDown
         AddHandler Me.WatchListView.DoubleClick, AddressOf Me.OnEditItemClick
         AddHandler Me._editHotFolderMenuItem.Click, AddressOf Me.OnEditItemClick
         AddHandler Me._deleteHotFolderMenuItem.Click, AddressOf Me.OnDeleteItemClick
@@ -2139,7 +2139,7 @@ Partial Class MainForm
         AddHandler Me.MoveRadioButton.CheckedChanged, AddressOf Me.OnFolderOptionChanged
         AddHandler Me._deleteRadioButton.CheckedChanged, AddressOf Me.OnFolderOptionChanged
         AddHandler Me.TargetBrowseButton.Click, AddressOf Me.OnBrowseTargetClick
-        AddHandler Me.SaveButton.Click, AddressOf Me.OnSaveClick2
+        AddHandler Me.SaveButton.Click, AddressOf Me.OnSaveHotFolderClick
         AddHandler Me._hotCancelButton.Click, AddressOf Me.OnCancelEditClick
         Me.EditPanel.ResumeLayout(False)
         Me.ContextMenu.ResumeLayout(False)

@@ -67,7 +67,7 @@ Partial Public Class MainForm
     Private Sub OnListSelectionChanged(ByVal sender As Object, ByVal e As EventArgs)
         If GetFilesListView().SelectedItems.Count = 1 Then
             Dim imgIndex As Integer = GetFilesListView().SelectedItems.Item(0).ImageIndex
-            ' Reopening uses the same 169 height as ToggleRow2 and keeps the view menu check in
+            ' Reopening uses the same 169 height as TogglePrintOptionsRow and keeps the view menu check in
             ' step.
             If GetMainLayout().RowStyles(2).Height = 0 Then
                 GetMainLayout().RowStyles(2).Height = 169
@@ -83,15 +83,15 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub OnTogglePanelClick(ByVal sender As Object, ByVal e As EventArgs)
-        TogglePanel1()
+        ToggleSchedulerPane()
     End Sub
     Private Sub OnShowFirstRowClick(ByVal sender As Object, ByVal e As EventArgs)
-        ' ToggleRow2 flips the row either way, so this handler and OnHideFirstRowClick have the
+        ' TogglePrintOptionsRow flips the row either way, so this handler and OnHideFirstRowClick have the
         ' same effect.
-        ToggleRow2(0)
+        TogglePrintOptionsRow(0)
     End Sub
     Private Sub OnHideFirstRowClick(ByVal sender As Object, ByVal e As EventArgs)
-        ToggleRow2(0)
+        TogglePrintOptionsRow(0)
     End Sub
     Private Sub OnSwitchViewClick(ByVal sender As Object, ByVal e As EventArgs)
         GetSidebarPanel().Visible = True
@@ -155,8 +155,8 @@ Partial Public Class MainForm
         GetContentPanel3().Visible = False
     End Sub
 
-    Private Sub OnTogglePanel1Click(ByVal sender As Object, ByVal e As EventArgs)
-        TogglePanel1()
+    Private Sub OnToggleSchedulerPaneClick(ByVal sender As Object, ByVal e As EventArgs)
+        ToggleSchedulerPane()
     End Sub
     Private Sub OnPanelChecksChanged(ByVal sender As Object, ByVal e As EventArgs)
         UpdatePanelLayout()
@@ -181,17 +181,17 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub TogglePanel1()
+    Private Sub ToggleSchedulerPane()
         If Not GetInnerSplitView().Panel1Collapsed Then
             GetInnerSplitView().Panel1Collapsed = True
         Else
             GetInnerSplitView().Panel1Collapsed = False
         End If
     End Sub
-    Private Sub OnToggleRow3Click(ByVal sender As Object, ByVal e As EventArgs)
-        ToggleRow3()
+    Private Sub OnPrinterAreaMenuClick(ByVal sender As Object, ByVal e As EventArgs)
+        TogglePrinterRow()
     End Sub
-    Private Sub ToggleRow3()
+    Private Sub TogglePrinterRow()
         ' A height of 0 means hidden, and the action layout visibility follows the row.
         If GetMainLayout().RowStyles.Item(3).Height = 0 Then
             GetMainLayout().RowStyles.Item(3).Height = 110
@@ -202,11 +202,11 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub OnShowRow2Click(ByVal sender As Object, ByVal e As EventArgs)
-        ToggleRow2(0)
+    Private Sub OnPrintOptionMenuClick(ByVal sender As Object, ByVal e As EventArgs)
+        TogglePrintOptionsRow(0)
     End Sub
 
-    Private Sub ToggleRow2(ByVal tabIndex As Integer)
+    Private Sub TogglePrintOptionsRow(ByVal tabIndex As Integer)
         If GetMainLayout().RowStyles(2).Height = 0 Then
             GetMainLayout().RowStyles(2).Height = 169
             GetViewMenuItem().Checked = True

@@ -37,11 +37,11 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Public Sub MarkAsFailed()
+    Public Sub DeactivateAllTasks()
         ApplyStatus(StringTable.GetString217())
     End Sub
 
-    Public Sub MarkAsPassed()
+    Public Sub ActivateAllTasks()
         ApplyStatus(StringTable.GetString218())
     End Sub
 
@@ -55,29 +55,29 @@ Partial Public Class MainForm
                 GetMenuItemTwo().DropDownItems.Add(StringTable.GetString219())
                 ' Index 0 is the item just added, since the collection was cleared above.
                 AddHandler GetMenuItemTwo().DropDownItems(0).Click, Sub(sender As Object, e As EventArgs)
-                                                                        MarkAsFailed()
+                                                                        DeactivateAllTasks()
                                                                     End Sub
                 GetMenuItemTwo().DropDownItems.Add(StringTable.GetString220())
                 AddHandler GetMenuItemTwo().DropDownItems(GetMenuItemTwo().DropDownItems.Count - 1).Click, Sub(sender As Object, e As EventArgs)
-                                                                                                               MarkAsPassed()
+                                                                                                               ActivateAllTasks()
                                                                                                            End Sub
                 GetMenuItemTwo().DropDownItems.Add(StringTable.GetString221())
                 HelpMenuItem().DropDownItems.Add(StringTable.GetString219())
                 AddHandler HelpMenuItem().DropDownItems(0).Click, Sub(sender As Object, e As EventArgs)
-                                                                      MarkAsFailed()
+                                                                      DeactivateAllTasks()
                                                                   End Sub
                 HelpMenuItem().DropDownItems.Add(StringTable.GetString220())
                 AddHandler HelpMenuItem().DropDownItems(HelpMenuItem().DropDownItems.Count - 1).Click, Sub(sender As Object, e As EventArgs)
-                                                                                                           MarkAsPassed()
+                                                                                                           ActivateAllTasks()
                                                                                                        End Sub
                 HelpMenuItem().DropDownItems.Add(StringTable.GetString221())
                 GetStatusMenuItem().DropDownItems.Add(StringTable.GetString219())
                 AddHandler GetStatusMenuItem().DropDownItems(0).Click, Sub(sender As Object, e As EventArgs)
-                                                                           MarkAsFailed()
+                                                                           DeactivateAllTasks()
                                                                        End Sub
                 GetStatusMenuItem().DropDownItems.Add(StringTable.GetString220())
                 AddHandler GetStatusMenuItem().DropDownItems(GetStatusMenuItem().DropDownItems.Count - 1).Click, Sub(sender As Object, e As EventArgs)
-                                                                                                                     MarkAsPassed()
+                                                                                                                     ActivateAllTasks()
                                                                                                                  End Sub
                 GetStatusMenuItem().DropDownItems.Add(StringTable.GetString221())
                 For Each item As ListViewItem In GetEntryListView().Items
@@ -343,7 +343,7 @@ Partial Public Class MainForm
             ' The mode text is set by LoadTree for adding and by OpenEntry for editing.
             If GetModeLabel().Text = StringTable.GetString212() Then
                 ' A failed add leaves the panels unchanged.
-                If TryAddPage() = False Then Return
+                If TryAddTask() = False Then Return
                 ' When flagged, focus moves to the end picker and the flag is reset, so the next
                 ' save starts clear.
                 If _duplicateFound Then

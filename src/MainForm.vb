@@ -36,7 +36,7 @@ Partial Public Class MainForm
     Private _duplicateFound As Boolean = False
     Private _isHotFolderActive As Boolean = True
     Private _isDirty As Boolean = False
-    Private _lastCode As Object = 786
+    Private _lastFormWidth As Object = 786
     Private _isDone As Boolean = False
     Private _initialStatus As String = StringTable.GetString39()
 
@@ -173,22 +173,22 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub HandleClearStatus(sender As Object, e As EventArgs)
+    Private Sub OnAddFilesMenuClick(sender As Object, e As EventArgs)
         Call BrowseFiles()
         barLabelFolderSearch.Text = StringTable.GetString39()
     End Sub
 
-    Private Sub HandleClearAllStatus(sender As Object, e As EventArgs)
+    Private Sub OnAddFolderButtonClick(sender As Object, e As EventArgs)
         Call BrowseFolder()
         barLabelFolderSearch.Text = StringTable.GetString39()
     End Sub
 
-    Private Sub HandleResetStatus(sender As Object, e As EventArgs)
+    Private Sub OnAddFilesContextClick(sender As Object, e As EventArgs)
         Call BrowseFiles()
         barLabelFolderSearch.Text = StringTable.GetString39()
     End Sub
 
-    Private Sub HandleResetAllStatus(sender As Object, e As EventArgs)
+    Private Sub OnAddFolderMenuClick(sender As Object, e As EventArgs)
         Call BrowseFolder()
         barLabelFolderSearch.Text = StringTable.GetString39()
     End Sub
@@ -676,7 +676,7 @@ Partial Public Class MainForm
         ProcessSelectedFiles()
     End Sub
 
-    Private Sub HandleClearClick(sender As Object, e As EventArgs)
+    Private Sub OnAddFilesButtonClick(sender As Object, e As EventArgs)
         Call BrowseFiles()
         barLabelFolderSearch.Text = StringTable.GetString39()
     End Sub
@@ -788,7 +788,7 @@ Partial Public Class MainForm
         BrowseFolder()
     End Sub
 
-    Private Sub ResetTreeView(sender As Object, e As EventArgs)
+    Private Sub OnCancelTaskClick(sender As Object, e As EventArgs)
 
         NavigationTreeView.Nodes.Clear()
         GetStatusPanel.Visible = False

@@ -135,7 +135,7 @@ Public Class HotFolderTests
             ' Right-click on the first row, as the list's MouseDown handler sets the toggle item's text.
             rows(0).Selected = True
             Dim at = rows(0).Bounds.Location + New Size(3, 3)
-            Run(form, "OnListMouseDown2", form.WatchListView, New MouseEventArgs(MouseButtons.Right, 1, at.X, at.Y, 0))
+            Run(form, "OnHotFolderListMouseDown", form.WatchListView, New MouseEventArgs(MouseButtons.Right, 1, at.X, at.Y, 0))
             form.ContextMenu.Close()
             Assert.Equal(StringTable.GetString225(), form.ViewMenuItem.Text)
             form.ViewMenuItem.PerformClick()
