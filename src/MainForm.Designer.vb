@@ -8,22 +8,22 @@ Partial Class MainForm
     Private _totalBytes As Long
     Private _processedBytes As Long
     Private _comBridge As Object
-    Private _pendingSchedule As Object
-    Private _cachedFileList As Object
+    Private _spreadsheetApp As Object
+    Private _presentationApp As Object
     Private _cachedFolderTree As Object
     Private _cachedPrinterSettings As Object
     Public Shared FoundFiles As String()
     Private _lastItem As System.Windows.Forms.ListViewItem
     Private _documentPrintState As Object
     Private _currentExtension As Object
-    Private _presentationPrintState As Object
+    Private _currentFileType As Object
     Private _selectedPrinter As Object
     Private _currentItem As Object
     Private _processedCount2 As Object
-    Private _customRangeState As Object
+    Private _startTime As Object
     Private _endTime As Object
-    Private _headerFooterState As Object
-    Private _fontSettingsState As Object
+    Private _elapsedTime As Object
+    Private _elapsedText As Object
     Private _scaleSettingsState As Object
     Private _orientationState As Object
     Private _duplexState As Object
@@ -54,7 +54,7 @@ Partial Class MainForm
     Private _draggedItems As System.Windows.Forms.ListViewItem()
     Private _taskXmlDocument As System.Xml.XmlDocument
     Private _taskXmlWriter As System.Xml.XmlWriter
-    Private _pendingSourceControl As Object
+    Private _remainingTime As Object
     Private _nextRunTime As System.DateTime
     Private _logBuilder As System.Text.StringBuilder
     Private _loadingDialog As LoadingDialog

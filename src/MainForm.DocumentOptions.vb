@@ -115,7 +115,7 @@ Partial Public Class MainForm
         End Select
     End Sub
 
-    Private Sub ApplyOptions(aktdoc As Object)
+    Private Sub ApplySpreadsheetOptions(aktdoc As Object)
         Try
             Dim target As Object = CallByName(aktdoc, StringTable.GetString342(), CallType.Get)
             If GetCheckBoxSlot14().Checked Then
@@ -175,29 +175,29 @@ Partial Public Class MainForm
             CallByName(aktdoc, StringTable.GetString327(), CallType.Let, True)
             CallByName(aktdoc, StringTable.GetString361(), CallType.Let, False)
         Catch ex1 As Exception
-            ' This uses the same log prefix as ApplyOptions, so entries from the two methods
+            ' This uses the same log prefix as ApplySpreadsheetOptions, so entries from the two methods
             ' look the same.
             _errorLog &= StringTable.GetString374() & ex1.Message
         End Try
     End Sub
 
-    Private Sub GenerateDocument()
+    Private Sub PrintSpreadsheet()
         Try
             Dim doc As Object, target As Object
-            If _pendingSchedule Is Nothing Then
+            If _spreadsheetApp Is Nothing Then
                 ' The automation object is created once and reused by later calls as long as
                 ' the field is set.
-                _pendingSchedule = CreateObject(StringTable.GetString375(), StringTable.GetString39())
+                _spreadsheetApp = CreateObject(StringTable.GetString375(), StringTable.GetString39())
             End If
             ' The property is switched off only when it reads True, so a False value is never
             ' written again.
-            If CallByName(_pendingSchedule, StringTable.GetString338(), CallType.Get) = True Then
-                CallByName(_pendingSchedule, StringTable.GetString338(), CallType.Let, False)
+            If CallByName(_spreadsheetApp, StringTable.GetString338(), CallType.Get) = True Then
+                CallByName(_spreadsheetApp, StringTable.GetString338(), CallType.Let, False)
             End If
-            doc = CallByName(CallByName(_pendingSchedule, StringTable.GetString376(), CallType.Get), StringTable.GetString340(), CallType.Get, _currentFilePath2)
+            doc = CallByName(CallByName(_spreadsheetApp, StringTable.GetString376(), CallType.Get), StringTable.GetString340(), CallType.Get, _currentFilePath)
             CallByName(CallByName(doc, StringTable.GetString377(), CallType.Get, 1), StringTable.GetString228(), CallType.Method)
             target = CallByName(doc, StringTable.GetString378(), CallType.Get)
-            ApplyOptions(target)
+            ApplySpreadsheetOptions(target)
             If _activeMode = 0 Then
                 ' InvokeMember pairs the two values with the two names in order, so 1 and True
                 ' are passed as named arguments rather than by position; _activeMode 0 calls

@@ -127,9 +127,9 @@ Partial Public Class MainForm
         If i.SubItems(4).Text = StringTable.GetString218() Then
           ' The remaining time is the due time in sub-item 6 minus now. It is negative once that
           ' time has passed. A text that doesn't parse as a date throws here.
-          _pendingSourceControl = DateTime.Parse(i.SubItems(6).Text).Subtract(Now)
-          _pendingSourceControl = New TimeSpan(CInt(CallByName(_pendingSourceControl, StringTable.GetString435(), CallType.Get)), CInt(CallByName(_pendingSourceControl, StringTable.GetString316(), CallType.Get)), CInt(CallByName(_pendingSourceControl, StringTable.GetString317(), CallType.Get)))
-          If CallByName(_pendingSourceControl, StringTable.GetString436(), CallType.Get) < 0 Then 'Restart the printer
+          _remainingTime = DateTime.Parse(i.SubItems(6).Text).Subtract(Now)
+          _remainingTime = New TimeSpan(CInt(CallByName(_remainingTime, StringTable.GetString435(), CallType.Get)), CInt(CallByName(_remainingTime, StringTable.GetString316(), CallType.Get)), CInt(CallByName(_remainingTime, StringTable.GetString317(), CallType.Get)))
+          If CallByName(_remainingTime, StringTable.GetString436(), CallType.Get) < 0 Then 'Restart the printer
             ' Arguments map to ProcessFolder(filter, sourcePath, targetPath): sub-item 1 is the
             ' filter, the row key is the source folder, and sub-item 3 is the target.
             ProcessFolder(i.SubItems(1).Text, i.Name, i.SubItems(3).Text)
@@ -138,7 +138,7 @@ Partial Public Class MainForm
             ' 10:02, the next run is 10:17.
             i.SubItems(6).Text = Now.AddMinutes(i.SubItems(7).Text)
           Else
-            i.SubItems(5).Text = _pendingSourceControl.ToString
+            i.SubItems(5).Text = _remainingTime.ToString
           End If
         End If
       Next

@@ -9,7 +9,7 @@ Partial Public Class MainForm
 
 #End Region
 
-    Private Sub ExportDocument(host As Object)
+    Private Sub ApplyPresentationOptions(host As Object)
 
         Try
             Dim activeDoc As Object = CallByName(host, StringTable.GetString380(), CallType.Get)
@@ -100,19 +100,19 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub RunExport()
+    Private Sub PrintPresentation()
 
         Try
             Dim doc As Object
 
             ' The object is created once and reused for every later file in the batch.
-            If _cachedFileList Is Nothing Then _cachedFileList = CreateObject(StringTable.GetString393(), StringTable.GetString39())
+            If _presentationApp Is Nothing Then _presentationApp = CreateObject(StringTable.GetString393(), StringTable.GetString39())
 
-            doc = CallByName(CallByName(_cachedFileList, StringTable.GetString394(), CallType.Get), StringTable.GetString340(), CallType.Method, _currentFilePath2, -1, 0, 0)
+            doc = CallByName(CallByName(_presentationApp, StringTable.GetString394(), CallType.Get), StringTable.GetString340(), CallType.Method, _currentFilePath, -1, 0, 0)
 
-            ' ExportDocument catches its own errors, so the method below still runs when setting
+            ' ApplyPresentationOptions catches its own errors, so the method below still runs when setting
             ' options fails.
-            ExportDocument(doc)
+            ApplyPresentationOptions(doc)
 
             CallByName(doc, StringTable.GetString344(), CallType.Method)
 
@@ -168,7 +168,7 @@ Partial Public Class MainForm
             ' The flag is written only when it currently reads True.
             If CallByName(CallByName(_cachedFolderTree, StringTable.GetString396(), CallType.Get), StringTable.GetString338(), CallType.Get) = True Then CallByName(CallByName(_cachedFolderTree, StringTable.GetString396(), CallType.Get), StringTable.GetString338(), CallType.Let, False)
 
-            doc = CallByName(_cachedFolderTree, StringTable.GetString340(), CallType.Method, _currentFilePath2)
+            doc = CallByName(_cachedFolderTree, StringTable.GetString340(), CallType.Method, _currentFilePath)
 
             CallByName(doc, StringTable.GetString397(), CallType.Method)
 
@@ -191,7 +191,7 @@ Partial Public Class MainForm
 
             With Info.StartInfo
                 .Verb = StringTable.GetString399()
-                .FileName = _currentFilePath2
+                .FileName = _currentFilePath
                 .CreateNoWindow = True
                 .WindowStyle = ProcessWindowStyle.Hidden
             End With
@@ -233,7 +233,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub PublishReport()
+    Private Sub PrintTextDocument()
 
         Try
             Dim doc As Object
@@ -251,10 +251,10 @@ Partial Public Class MainForm
             ' The first member name is tried, and any failure falls back to the second name with
             ' the same arguments.
             Try
-                doc = NewLateBinding.LateGet(CallByName(_comBridge, StringTable.GetString339(), CallType.Get), Nothing, StringTable.GetString401(), New Object() {0, _currentFilePath2}, New String() {StringTable.GetString341()}, Nothing, Nothing)
+                doc = NewLateBinding.LateGet(CallByName(_comBridge, StringTable.GetString339(), CallType.Get), Nothing, StringTable.GetString401(), New Object() {0, _currentFilePath}, New String() {StringTable.GetString341()}, Nothing, Nothing)
 
             Catch ex2 As Exception
-                doc = NewLateBinding.LateGet(CallByName(_comBridge, StringTable.GetString339(), CallType.Get), Nothing, StringTable.GetString340(), New Object() {0, _currentFilePath2}, New String() {StringTable.GetString341()}, Nothing, Nothing)
+                doc = NewLateBinding.LateGet(CallByName(_comBridge, StringTable.GetString339(), CallType.Get), Nothing, StringTable.GetString340(), New Object() {0, _currentFilePath}, New String() {StringTable.GetString341()}, Nothing, Nothing)
 
             End Try
 
@@ -294,7 +294,7 @@ Partial Public Class MainForm
         Try
             Dim doc As Object
 
-            ' Shares the automation object with PublishReport; ReleaseHandles resets its options.
+            ' Shares the automation object with PrintTextDocument; ReleaseHandles resets its options.
             If _comBridge Is Nothing Then
                 _comBridge = CreateObject(StringTable.GetString336(), StringTable.GetString39())
                 CallByName(_comBridge, StringTable.GetString337(), CallType.Let, _selectedPrinter)
@@ -302,7 +302,7 @@ Partial Public Class MainForm
 
             If CallByName(_comBridge, StringTable.GetString338(), CallType.Get) = True Then CallByName(_comBridge, StringTable.GetString338(), CallType.Let, False)
 
-            doc = CallByName(CallByName(_comBridge, StringTable.GetString339(), CallType.Get), StringTable.GetString340(), CallType.Method, _currentFilePath2)
+            doc = CallByName(CallByName(_comBridge, StringTable.GetString339(), CallType.Get), StringTable.GetString340(), CallType.Method, _currentFilePath)
 
             ' The check boxes of the first tab, then the range, pages and zoom taken from its combos.
             ApplyPrinterOptions(_comBridge)
@@ -338,11 +338,11 @@ Partial Public Class MainForm
     Private Sub DrawPageImage(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs)
 
         ' The job name is the bare file name. For example, "C:\scans\page.png" becomes "page".
-        GetPrinter().DocumentName = System.IO.Path.GetFileNameWithoutExtension(_currentFilePath2)
+        GetPrinter().DocumentName = System.IO.Path.GetFileNameWithoutExtension(_currentFilePath)
 
         ' Image.FromFile keeps the file locked until the image is disposed. Using releases it once
         ' drawing ends.
-        Using Icon As System.Drawing.Image = System.Drawing.Image.FromFile(_currentFilePath2)
+        Using Icon As System.Drawing.Image = System.Drawing.Image.FromFile(_currentFilePath)
             Dim g = e.Graphics
 
             ' The image is drawn at its own size from 5,5, with no scaling. HasMorePages is never

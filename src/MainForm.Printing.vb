@@ -4,7 +4,7 @@ Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
     'Declare variables and arrays.
-    Dim _currentFilePath2 As Object
+    Dim _currentFilePath As Object
 
     'Create file list for a node.
     Public Sub LoadNodeFiles(ByVal strNodeName As String)
@@ -35,7 +35,7 @@ Partial Public Class MainForm
                         Next
                     Else
                         'Get files from top-level folder.
-                        FoundFiles = CustomDirectory.GetFiles(objCurrentNode.Nodes(0).Nodes(0).Text, _currentFilePath.Replace(StringTable.GetString199(), StringTable.GetString200()), CustomDirectory.DirectoryOption.TopDirectoryOnly)
+                        FoundFiles = CustomDirectory.GetFiles(objCurrentNode.Nodes(0).Nodes(0).Text, _searchPattern.Replace(StringTable.GetString199(), StringTable.GetString200()), CustomDirectory.DirectoryOption.TopDirectoryOnly)
                         'If there was some kind of file in there,
                         'Get a list of all the files.
                         If FoundFiles IsNot Nothing Then
@@ -141,7 +141,7 @@ Partial Public Class MainForm
     End Sub
 
     'Set the default printer.
-    Private Sub InvokeNameLookup(ByVal strPrinter As String)
+    Private Sub SetDefaultPrinter(ByVal strPrinter As String)
         ' Created outside the Try, so a failure to create the object goes to the caller instead of
         ' the log.
         Dim objDefaultPrinter As Object = CreateObject(StringTable.GetString285(), StringTable.GetString39())
@@ -248,7 +248,7 @@ Partial Public Class MainForm
     '=====================================================================================================
     'Read settings from the form.
     '=====================================================================================================
-    Private Sub SaveSettings2()
+    Private Sub ReadPrintSettings()
         'Reset cancel flag.
         _cancelRequested = False
 
@@ -334,8 +334,8 @@ Partial Public Class MainForm
         End If
 
         'Set the new printer as the default.
-        InvokeNameLookup(CStr(_selectedPrinter))
-        ' Runs after InvokeNameLookup, so the new PageSettings is built once that call has been
+        SetDefaultPrinter(CStr(_selectedPrinter))
+        ' Runs after SetDefaultPrinter, so the new PageSettings is built once that call has been
         ' made.
         ApplyDefaultPageSettings()
 
@@ -382,7 +382,7 @@ Partial Public Class MainForm
     '=====================================================================================================
     Private Sub ProcessItems()
         'Get variables.
-        SaveSettings2()
+        ReadPrintSettings()
 
         'Loop through items collection.
         For Each objCurrentItem As ListViewItem In GetFileListView().Items
@@ -393,37 +393,37 @@ Partial Public Class MainForm
             objCurrentItem.BackColor = Color.RoyalBlue
             objCurrentItem.ForeColor = Color.AliceBlue
             ' Column 2 holds the path, per the layout set in LoadNodeFiles.
-            _currentFilePath2 = objCurrentItem.SubItems(2).Text
-            _presentationPrintState = objCurrentItem.ImageIndex
+            _currentFilePath = objCurrentItem.SubItems(2).Text
+            _currentFileType = objCurrentItem.ImageIndex
             ' Keeps the first three characters of the extension, dot included, lower-cased. For
             ' example, "Report.DOCX" gives ".do", "a.pdf" gives ".pd", and a name with no
             ' extension gives an empty value.
-            _currentExtension = Mid(Path.GetExtension(CStr(_currentFilePath2)), 1, 3).ToLower
+            _currentExtension = Mid(Path.GetExtension(CStr(_currentFilePath)), 1, 3).ToLower
             _processedCount2 += 1
             objCurrentItem.SubItems(1).Text = StringTable.GetString312()
             ' The total is the full list count, including files not reached if the batch is
             ' cancelled.
             GetProgressLabel().Text = StringTable.GetString313() & _processedCount2 & StringTable.GetString314() & GetFileListView().Items.Count
             ' Start time of this file, compared with _endTime once it has printed.
-            _customRangeState = Now()
+            _startTime = Now()
 
             'Refresh screen.
             Application.DoEvents()
 
             'Print the file.
-            DispatchAction()
+            PrintCurrentFile()
             If _hasError = False Then
                 _endTime = Now()
                 'Update status.
-                _headerFooterState = CallByName(_endTime, StringTable.GetString315(), CallType.Get, _customRangeState)
+                _elapsedTime = CallByName(_endTime, StringTable.GetString315(), CallType.Get, _startTime)
                 ' When the first property matches the string-table value, only the second property
                 ' is shown. Otherwise both are joined.
-                If CallByName(_headerFooterState, StringTable.GetString316(), CallType.Get).ToString() = StringTable.GetString207() Then
-                    _fontSettingsState = CallByName(_headerFooterState, StringTable.GetString317(), CallType.Get).ToString() & StringTable.GetString318()
+                If CallByName(_elapsedTime, StringTable.GetString316(), CallType.Get).ToString() = StringTable.GetString207() Then
+                    _elapsedText = CallByName(_elapsedTime, StringTable.GetString317(), CallType.Get).ToString() & StringTable.GetString318()
                 Else
-                    _fontSettingsState = CallByName(_headerFooterState, StringTable.GetString316(), CallType.Get).ToString() & StringTable.GetString319() & CallByName(_headerFooterState, StringTable.GetString317(), CallType.Get).ToString() & StringTable.GetString318()
+                    _elapsedText = CallByName(_elapsedTime, StringTable.GetString316(), CallType.Get).ToString() & StringTable.GetString319() & CallByName(_elapsedTime, StringTable.GetString317(), CallType.Get).ToString() & StringTable.GetString318()
                 End If
-                objCurrentItem.SubItems(1).Text = StringTable.GetString320() & _fontSettingsState
+                objCurrentItem.SubItems(1).Text = StringTable.GetString320() & _elapsedText
                 objCurrentItem.ForeColor = Color.RoyalBlue
             Else
                 'Set status.
@@ -456,9 +456,9 @@ Partial Public Class MainForm
 
     'Background worker.
     Private Sub OnWorkerDoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
-        ' Runs on a background thread. The handler is chosen from _presentationPrintState as it
+        ' Runs on a background thread. The handler is chosen from _currentFileType as it
         ' stands when the worker starts.
-        DispatchAction()
+        PrintCurrentFile()
     End Sub
 
     '=====================================================================================================
@@ -515,13 +515,13 @@ Partial Public Class MainForm
                 ' stay set.
                 _comBridge = Nothing
             End If
-            If Not _pendingSchedule Is Nothing Then
-                CallByName(_pendingSchedule, StringTable.GetString324(), CallType.Method)
-                _pendingSchedule = Nothing
+            If Not _spreadsheetApp Is Nothing Then
+                CallByName(_spreadsheetApp, StringTable.GetString324(), CallType.Method)
+                _spreadsheetApp = Nothing
             End If
-            If Not _cachedFileList Is Nothing Then
-                CallByName(_cachedFileList, StringTable.GetString324(), CallType.Method)
-                _cachedFileList = Nothing
+            If Not _presentationApp Is Nothing Then
+                CallByName(_presentationApp, StringTable.GetString324(), CallType.Method)
+                _presentationApp = Nothing
             End If
         Catch ex As Exception
             _errorLog += StringTable.GetString325() & ex.Message
@@ -534,20 +534,20 @@ Partial Public Class MainForm
     '=====================================================================================================
     'Print file.
     '=====================================================================================================
-    Private Sub DispatchAction()
+    Private Sub PrintCurrentFile()
         '=========================================================================================
         'Print depending on file type.
         '=========================================================================================
-        Select Case _presentationPrintState
+        Select Case _currentFileType
             ' Only the image indexes listed here dispatch anything. For any other index nothing
             ' runs, the error flag stays as it was, and the item is reported with an elapsed time
             ' like a finished file.
             Case 0
                 PrintWordDocument()
             Case 1
-                GenerateDocument()
+                PrintSpreadsheet()
             Case 2
-                RunExport()
+                PrintPresentation()
             Case 6
                 SaveSheet()
             Case 4
@@ -555,7 +555,7 @@ Partial Public Class MainForm
             Case 7
                 PrintDocument()
             Case 14
-                ' This option is read for every file instead of being captured in SaveSettings2. A
+                ' This option is read for every file instead of being captured in ReadPrintSettings. A
                 ' change made while DoEvents runs during the batch applies to the files that
                 ' follow.
                 If GetDescRadio().Checked = True Then
@@ -565,7 +565,7 @@ Partial Public Class MainForm
                 End If
             Case 3
                 If GetEnableCheckBox().Checked = True Then
-                    PublishReport()
+                    PrintTextDocument()
                 Else
                     PrintFile()
                 End If

@@ -12,7 +12,7 @@ Partial Public Class MainForm
     ''' <summary>
     ''' Search pattern passed to the folder scan, rebuilt from the type boxes.
     ''' </summary>
-    Private _currentFilePath As String = StringTable.GetString129()
+    Private _searchPattern As String = StringTable.GetString129()
     ''' <summary>
     ''' Path of the saved tree file, read on load and written on close.
     ''' </summary>
@@ -511,31 +511,31 @@ Partial Public Class MainForm
 
             If GetCheckBoxSeven.Checked = False Then
 
-                _currentFilePath = StringTable.GetString39()
+                _searchPattern = StringTable.GetString39()
 
-                If GetCheckBoxEight.Checked = True Then _currentFilePath = StringTable.GetString192()
-                If GetCheckBoxFour.Checked = True Then _currentFilePath = _currentFilePath & StringTable.GetString193()
-                If GetCheckBoxThree2.Checked = True Then _currentFilePath = _currentFilePath & StringTable.GetString194()
-                If GetCheckBoxTwo2.Checked = True Then _currentFilePath = _currentFilePath & StringTable.GetString195()
-                If GetCheckBoxNine.Checked = True Then _currentFilePath = _currentFilePath & StringTable.GetString196()
-                If GetCheckBoxSix.Checked = True Then _currentFilePath = _currentFilePath & StringTable.GetString197()
-                If GetCheckBoxFive2.Checked = True Then _currentFilePath = _currentFilePath & StringTable.GetString198()
+                If GetCheckBoxEight.Checked = True Then _searchPattern = StringTable.GetString192()
+                If GetCheckBoxFour.Checked = True Then _searchPattern = _searchPattern & StringTable.GetString193()
+                If GetCheckBoxThree2.Checked = True Then _searchPattern = _searchPattern & StringTable.GetString194()
+                If GetCheckBoxTwo2.Checked = True Then _searchPattern = _searchPattern & StringTable.GetString195()
+                If GetCheckBoxNine.Checked = True Then _searchPattern = _searchPattern & StringTable.GetString196()
+                If GetCheckBoxSix.Checked = True Then _searchPattern = _searchPattern & StringTable.GetString197()
+                If GetCheckBoxFive2.Checked = True Then _searchPattern = _searchPattern & StringTable.GetString198()
                 ' This option replaces the pattern built above rather than appending to it.
-                If GetEnableCheckBox2.Checked = True Then _currentFilePath = StringTable.GetString199() & GetComboSelector.Text
+                If GetEnableCheckBox2.Checked = True Then _searchPattern = StringTable.GetString199() & GetComboSelector.Text
 
                 ' With no type chosen, the scan falls back to the all-files box and the field's
                 ' initial pattern.
-                If _currentFilePath = StringTable.GetString39() Then
+                If _searchPattern = StringTable.GetString39() Then
 
                     GetCheckBoxSeven.Checked = True
-                    _currentFilePath = StringTable.GetString129()
+                    _searchPattern = StringTable.GetString129()
 
                 End If
 
             Else
 
                 ' The all-files box takes the field's initial pattern, not the one of an earlier scan.
-                _currentFilePath = StringTable.GetString129()
+                _searchPattern = StringTable.GetString129()
 
             End If
 
@@ -566,7 +566,7 @@ Partial Public Class MainForm
 
                     Try
 
-                        FoundFiles = CustomDirectory.GetFiles(processDirectory, _currentFilePath.Replace(StringTable.GetString199(), StringTable.GetString200()), CType(SO, CustomDirectory.DirectoryOption))
+                        FoundFiles = CustomDirectory.GetFiles(processDirectory, _searchPattern.Replace(StringTable.GetString199(), StringTable.GetString200()), CType(SO, CustomDirectory.DirectoryOption))
 
                         If FoundFiles.Length > 0 Then
 
@@ -621,7 +621,7 @@ Partial Public Class MainForm
                 ' As in the walk above, a folder that cannot be read is logged and the scan ends.
                 Try
 
-                    FoundFiles = CustomDirectory.GetFiles(GetLabelOne2.Text, _currentFilePath.Replace(StringTable.GetString199(), StringTable.GetString200()), CType(SO, CustomDirectory.DirectoryOption))
+                    FoundFiles = CustomDirectory.GetFiles(GetLabelOne2.Text, _searchPattern.Replace(StringTable.GetString199(), StringTable.GetString200()), CType(SO, CustomDirectory.DirectoryOption))
 
                     If FoundFiles.Length > 0 Then
 

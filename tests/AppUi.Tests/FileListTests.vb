@@ -64,7 +64,7 @@ Public Class FileListTests
             form.GetCheckBoxSeven.Checked = True
             form.GetContentPanel3.Visible = True
             form._loadFilesButton.PerformClick()
-            Assert.Equal(StringTable.GetString129(), GetField(form, "_currentFilePath"))
+            Assert.Equal(StringTable.GetString129(), GetField(form, "_searchPattern"))
 
             ' A top-folder scan whose search fails is logged and ends like any other. (Tests run
             ' as root, whom no folder refuses; the pattern names a missing sub-folder instead.)
